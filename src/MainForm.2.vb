@@ -1,0 +1,122 @@
+Imports CloudsLoginAPI.HelperFunctions
+Imports DraviRioTreeListView.CustomNode
+Imports WinControls.ListView
+Imports YandexDiskClient.My.Resources
+Imports YandexDiskSDK
+Imports YandexDiskSDK.Client
+Imports YandexDiskSDK.Resource
+
+Partial Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Public Shared Property ydx As YandexDiskSDK.IClient
+    Public Property GrandRoot As CustomsItemNode
+
+
+    Private Sub B_close_Click(sender As Object, e As EventArgs) Handles B_close.Click
+        ' Options are written before Close so that changes made during the session persist.
+        LoadSaveDB(DBEnum.Save)
+        Close()
+    End Sub
+
+    Private Sub B_Minimize_Click(sender As Object, e As EventArgs) Handles B_Minimize.Click
+        WindowState = FormWindowState.Minimized
+    End Sub
+    Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+
+        Dim ddc As New DragControl
+        With ddc
+            .TargetControl = P_TITLE
+            .MaximiseOnDoubleClick = True
+        End With
+
+        ' Checking a parent clears the checks on its children, so bulk actions act on the parent
+        ' only.
+        TreeListView1.TurnoffChildrenChecksIfParentChecked = True
+
+        AddHandler B_cancelUpload.MouseLeave, AddressOf Me.b_cancelUpload_MouseLeave
+        AddHandler B_cancelUpload.MouseHover, AddressOf Me.b_cancelUpload_MouseHover
+        AddHandler B_cancelDownlod.MouseLeave, AddressOf Me.b_cancelDownlod_MouseLeave
+        AddHandler B_cancelDownlod.MouseHover, AddressOf Me.b_cancelDownlod_MouseHover
+        ProgressIndicator1.Start()
+        Me.CreateDB()
+        ' CreateDB must come before the load so that a first run has a document to read.
+        LoadSaveDB(DBEnum.Load)
+        ProgressIndicator1.Stop()
+    End Sub
+
+    Public Sub CreateDB()
+        Try
+            Using DB As New LiteDB.LiteDatabase(Application.StartupPath & "\Settings\YDCdb.db")
+                Dim opt = DB.GetCollection(Of OptionsTable)("Options")
+
+                ' GetCollection alone does not create the collection, so this check still detects
+                ' a first run and inserts the single options document.
+                If (Not DB.CollectionExists("Options")) Then
+                    opt.Insert(New OptionsTable())
+                End If
+            End Using
+        Catch ex As LiteDB.LiteException
+            ' Only LiteDB exceptions are shown here; any other exception propagates to the caller.
+            MsgBox(ex.Message)
+        End Try
+
+
+    End Sub
+    Public Sub LoadSaveDB(Action As DBEnum)
+        Try
+            Using DB As New LiteDB.LiteDatabase(Application.StartupPath & "\Settings\YDCdb.db")
+                Dim opt = DB.GetCollection(Of OptionsTable)("Options")
+                Select Case Action
+                    Case DBEnum.Load
+                        ' FindById returns Nothing when no document has id 1, which leaves
+                        ' ReadOnlySettings.opt empty for later reads.
+                        ReadOnlySettings.opt = opt.FindById(1)
+                    Case DBEnum.Save
+                        ' Update only replaces an existing document and does not insert one, so
+                        ' saving depends on CreateDB having run first.
+                        opt.Update(ReadOnlySettings.opt)
+                End Select
+
+            End Using
+        Catch ex As LiteDB.LiteException
+            MsgBox(ex.Message)
+        End Try
+
+    End Sub
+    Private Sub TSB_Opations_Click(sender As Object, e As EventArgs) Handles TSB_Opations.Click
+        Dim opationsForm As New _opations
+
+        If opationsForm.ShowDialog = Windows.Forms.DialogResult.OK Then
+
+        End If
+        ' The toggle is resynced whatever the dialog returns, so it always matches the stored
+        ' setting.
+        CB_ShowPreview.Checked = ReadOnlySettings.opt.ShowImageThumbnail
+    End Sub
+
+    <DebuggerStepThrough> _
+    Public Shared Function Status(ByVal Control As Label) As Task
+        Return Task.Run(Sub()
+                            ' The index runs from 0 to 1001, so PROGRESSTEXTS needs at least 1002
+                            ' entries; at 200 ms per step the loop lasts about 200 seconds.
+                            For i% = -1 To 1000
+                                Control.Text = "WAIT " & PROGRESSTEXTS(i + 1)
+                                System.Threading.Thread.Sleep(200)
+                            Next
+                        End Sub)
+    End Function
+
+    Public Shared Function ConvSize(Size As String) As String
+        ' Size is a byte count held as text; CDbl throws if it is not numeric.
+        Return DraviRioFunctions.Bytes_To_KbMbGb.SetBytes(CDbl(Size))
+    End Function
+    Public Sub ThrowError(ErrorMsg As Object)
+        ' The indicator is stopped before the modal message box, so it does not keep running while
+        ' the error is shown.
+        ProgressIndicator1.Stop()
+        MsgBox(ErrorMsg)
+        L_status.Text = CStr(ErrorMsg)
+    End Sub
+End Class

@@ -1,0 +1,414 @@
+Imports ISisFunctions
+Imports YandexDiskSDK
+Imports YandexDiskSDK.JSON
+Imports System.IO
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Signs in with the token from the login dialog, then rebuilds the tree from the account
+    ''' root. The client in ydx is replaced here, and every later call in this form goes through
+    ''' it.
+    ''' </summary>
+    Private Async Sub LoginToDisk()
+        Dim LoginDialog As New _login()
+        If LoginDialog.ShowDialog() = DialogResult.OK Then
+            GrandRoot.Nodes.Clear()
+            TreeListView1.Refresh()
+            ' The tree is already cleared at this point, so cancelling with an empty token
+            ' leaves an empty view. The progress indicator has not started yet, so there is
+            ' nothing to stop.
+            If String.IsNullOrEmpty(LoginDialog.T_AccessToken.Text) Then Exit Sub
+            ProgressIndicator1.Start()
+            Try
+                Dim cSettings As New ConnectionSettings With {
+                    .CloseConnection = True,
+                    .TimeOut = TimeSpan.FromMinutes(30),
+                    .Proxy = New ProxyConfig With {
+                        .ProxyIP = ReadOnlySettings.opt.ProxyIP,
+                        .ProxyPort = ReadOnlySettings.opt.ProxyPort,
+                        .ProxyUsername = ReadOnlySettings.opt.ProxyUsername,
+                        .ProxyPassword = ReadOnlySettings.opt.ProxyPassword,
+                        .SetProxy = ReadOnlySettings.opt.SetProxy}}
+                ydx = New YClient(LoginDialog.T_AccessToken.Text, CType(0, utilitiez.DestinationType), cSettings)
+                Dim UserInfo As JSON_UserInfo = Await ydx.UserInfo()
+                L_UsageResult.Text = String.Format("Quota: {0}/{1} - ({2})", FuncCore.ConvSize(UserInfo.used_space), FuncCore.ConvSize(UserInfo.total_space), If(UserInfo.is_paid, "Paid", "Free"))
+                ' Stopped here because Get_FoldersFiles starts and stops the indicator itself.
+                ProgressIndicator1.Stop()
+                Dim LoginNode = LoginDialog.LoginNode
+                ' Stamps the saved login with the time it was last used before storing it
+                ' back.
+                LoginNode._UsedDate = DateTime.Now
+                ReadOnlySettings.CLoginAPI.Update.Yandex(LoginNode)
+                Await Core.Post_Opation(ReadOnlySettings.opt.FontSize, ReadOnlySettings.opt.FontName)
+                ' The root is the account itself: its path is "/" and its size is the
+                ' account's used space, not a sum of its children.
+                GrandRoot = New CustomsItemNode With {
+                    .Text = "Home",
+                    ._Name = "Home",
+                    ._Path = "/",
+                    ._ID = CStr(0),
+                    ._Size_Int = UserInfo.used_space,
+                    ._Size_Str = FuncCore.ConvSize(UserInfo.used_space),
+                    ._FileOrFolder = CustomsItemNode.TyPeEnum.Root}
+                TreeListView1.Nodes.Add(GrandRoot)
+                GrandRoot.ImageIndex = 1
+                Await Get_FoldersFiles(GrandRoot, ReadOnlySettings.opt.LimitResults, 0)
+                FuncCore.Logging(LoggingTable.LoggingEnum.Login, String.Format("<{0}> Successfully Logged-in", UserInfo.user.display_name), Nothing)
+                TSB_refresh.Enabled = True
+                TSB_tasks.Enabled = True
+                ToolStrip1.Enabled = True
+                L_UsageResult.Enabled = True
+                P_Properties.Enabled = True
+                CB_ShowPreview.Checked = ReadOnlySettings.opt.ShowImageThumbnail
+                Status(L_status)
+            Catch ex As YandexException
+                ThrowError(ex.Message)
+            End Try
+        End If
+    End Sub
+
+    Private Async Sub RefreshAllFolders()
+        ProgressIndicator1.Start()
+        GrandRoot.Nodes.Clear()
+        TreeListView1.Refresh()
+        ProgressIndicator1.Stop()
+        Await Get_FoldersFiles(GrandRoot, ReadOnlySettings.opt.LimitResults, 0)
+    End Sub
+
+    Private Async Sub ReloadNode(Node As CustomsItemNode)
+        Node.Nodes.Clear()
+        Await Get_FoldersFiles(Node, ReadOnlySettings.opt.LimitResults, 0)
+    End Sub
+
+    Private Async Sub RefreshNodeOrParent(Node As CustomsItemNode)
+        ' Files refresh the folder that contains them. Folders and the root refresh
+        ' themselves.
+        Await RefreshAfterTaskFire(DirectCast(If(Node._FileOrFolder = CustomsItemNode.TyPeEnum.Directory OrElse Node._FileOrFolder = CustomsItemNode.TyPeEnum.Root, Node, Node.ParentNode), CustomsItemNode), False)
+    End Sub
+
+    Private Async Sub RefreshAfterCopy(Node As CustomsItemNode)
+        Await RefreshAfterTaskFire(Node, False)
+    End Sub
+
+    Private Async Sub RefreshAfterMove(Node As CustomsItemNode)
+        Await RefreshAfterTaskFire(Node, False)
+    End Sub
+
+    Private Async Sub RefreshAfterUpload(Node As CustomsItemNode)
+        Await RefreshAfterTaskFire(Node, False)
+    End Sub
+
+    Private Async Sub RefreshAfterFolderUpload(Node As CustomsItemNode)
+        Await RefreshAfterTaskFire(Node, False)
+    End Sub
+
+    Private Async Sub RefreshAfterDownload(Node As CustomsItemNode)
+        Await RefreshAfterTaskFire(Node, False)
+    End Sub
+
+    Private Async Sub RefreshAfterRemoteUpload(Node As CustomsItemNode)
+        Await RefreshAfterTaskFire(Node, False)
+    End Sub
+
+    ''' <summary>
+    ''' Loads one page of Root's children and appends them. Calling it with OffSet 0 starts a
+    ''' new listing, and the count labels are overwritten rather than added to.
+    ''' </summary>
+    Private Async Function Get_FoldersFiles(Root As CustomsItemNode, Limit As Integer, OffSet As Integer) As Task
+        ProgressIndicator1.Start()
+        Try
+            Dim Result As JSONFilesandFolders = Await ydx.ListAllFilesAndFolders(Root._Path, CType(2, utilitiez.Fields), Limit, OffSet, True, "S", CType(1, utilitiez.Sort))
+            L_FoldersCount.Text = CStr(Result.FoldersCount)
+            L_FileCount.Text = CStr(Result.FilesCount)
+            For Each Entry In Result.Entries.items
+                Dim Node As CustomsItemNode = MaKeSingleNode(Entry)
+                Root.Nodes.Add(Node)
+                ' The image index is the node type's enum value, so the image list order must
+                ' follow TyPeEnum.
+                Node.ImageIndex = CInt(Node._FileOrFolder)
+            Next
+            If Result.HasMore Then
+                ' The next page starts where this one ends. With Limit 20 and OffSet 0, Load
+                ' More asks for OffSet 20. This only switches the button on; LoadMoreItems and
+                ' RefreshSelectedFolder switch it off.
+                B_LoadMore.Tag = New Pageing With {.Limit = Limit, .OffSet = OffSet + Limit, .Root = Root}
+                B_LoadMore.Enabled = True
+            End If
+        Catch ex As YandexException
+            ThrowError(ex.Message)
+        End Try
+        ' Runs after the catch, so a failed listing still expands the node and stops the
+        ' indicator.
+        Root.Expand()
+        ' The top node gets no checkbox, so DeleteCheckedItems cannot receive it.
+        Root.RootNode.CheckBoxEnabled = False
+        ProgressIndicator1.Stop()
+    End Function
+
+    Private Async Sub LoadMoreItems()
+        ' B_LoadMore is enabled only after its Tag holds a Pageing, so the cast has a value
+        ' here.
+        Dim Paging As Pageing = DirectCast(B_LoadMore.Tag, Pageing)
+        ProgressIndicator1.Start()
+        Dim Result As JSONFilesandFolders = Await ydx.ListAllFilesAndFolders(Paging.Root._Path, CType(2, utilitiez.Fields), Paging.Limit, Paging.OffSet, True, "S", CType(1, utilitiez.Sort))
+        ' Counts add up across pages: 12 folders on the first page plus 8 here shows 20. This
+        ' parses the label text, so the label must already hold a number set by
+        ' Get_FoldersFiles.
+        L_FoldersCount.Text = CStr(CDbl(L_FoldersCount.Text) + Result.FoldersCount)
+        L_FileCount.Text = CStr(CDbl(L_FileCount.Text) + Result.FilesCount)
+        For Each Entry In Result.Entries.items
+            Dim Node As CustomsItemNode = MaKeSingleNode(Entry)
+            Paging.Root.Nodes.Add(Node)
+            Node.ImageIndex = CInt(Node._FileOrFolder)
+        Next
+        If Result.HasMore Then
+            B_LoadMore.Tag = New Pageing With {.Limit = Paging.Limit, .OffSet = Paging.OffSet + Paging.Limit, .Root = Paging.Root}
+            B_LoadMore.Enabled = True
+        Else
+            B_LoadMore.Enabled = False
+        End If
+        ' Collapsing and then expanding redraws the node with the rows that were just
+        ' appended.
+        Paging.Root.Collapse()
+        Paging.Root.Expand()
+        ProgressIndicator1.Stop()
+    End Sub
+
+    Private Async Sub RefreshSelectedFolder()
+        If TreeListView1.SelectedItems.Count > 0 Then
+            Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+            ' Only folders with no loaded children are fetched. Folders that are already
+            ' filled, and the root, are left as they are.
+            If SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Directory AndAlso SelectedNode.Nodes.Count <= 0 Then
+                ProgressIndicator1.Start()
+                SelectedNode.Nodes.Clear()
+                ' The Load More tag may still point at another folder's paging. It is switched
+                ' off until this folder's first page shows that more items exist.
+                B_LoadMore.Enabled = False
+                Await Get_FoldersFiles(SelectedNode, ReadOnlySettings.opt.LimitResults, 0)
+                ProgressIndicator1.Stop()
+                If SelectedNode.IsExpanded Then
+                    SelectedNode.Collapse()
+                    SelectedNode.Expand()
+                Else
+                    SelectedNode.Collapse()
+                    SelectedNode.Expand()
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Async Sub CreateFolderInSelected()
+        ' Expects a selected row. The same holds for every action below that reads
+        ' SelectedItems(0).
+        Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        Dim NewFolderDialog As New _CreateNewFolder()
+        With NewFolderDialog
+            ' Pre-fills a random 6-character name, which the user can change.
+            .T_NewFolderName.Text = GenerateRandomString.RandomString10Chart(6)
+        End With
+        If NewFolderDialog.ShowDialog() = DialogResult.OK Then
+            ProgressIndicator1.Start()
+            Try
+                Await ydx.CreateNewFolder(SelectedNode._Path, NewFolderDialog.T_NewFolderName.Text)
+                L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Create, String.Format("Folder <{0}> Created", NewFolderDialog.T_NewFolderName.Text), Nothing)
+                Await RefreshAfterTaskFire2(tSK.CREATE, New List(Of CustomsItemNode) From {SelectedNode}, Nothing)
+            Catch ex As YandexException
+                ThrowError(ex.Message)
+            End Try
+            ProgressIndicator1.Stop()
+        End If
+    End Sub
+
+    Private Async Sub DeleteSelectedItem()
+        Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        If MessageBox.Show(String.Format("Are you sure about deleting [{0}] . ?", SelectedNode._Name), "Deleting", MessageBoxButtons.YesNo) = DialogResult.Yes Then
+            ProgressIndicator1.Start()
+            Try
+                If Await ydx.TrashFileFolder(SelectedNode._Path) Then L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Delete, String.Format("{0} <{1}> Deleted", SelectedNode._FileOrFolder, SelectedNode._Path), Nothing)
+            Catch ex As YandexException
+                ThrowError(ex.Message)
+            End Try
+            ProgressIndicator1.Stop()
+            ' Runs outside the try, so the tree reloads whether or not the trash call
+            ' succeeded.
+            Await RefreshAfterTaskFire2(tSK.DELETE, New List(Of CustomsItemNode) From {SelectedNode}, Nothing)
+        End If
+    End Sub
+
+    Private Async Sub DeleteCheckedItems()
+        Dim CheckedNodes As List(Of CustomsItemNode) = TreeListView1.CheckedItems.Cast(Of Object)().Select(Function(Item) DirectCast(Item, CustomsItemNode)).ToList()
+        ' With nothing checked, no prompt is shown.
+        If Not CheckedNodes.Any() Then Exit Sub
+        If MessageBox.Show(String.Format("Are you sure about deleting [{0}] item/s. ?", CheckedNodes.Count), "Deleting", MessageBoxButtons.YesNo) = DialogResult.Yes Then
+            ProgressIndicator1.Start()
+            Try
+                ' An exception on one item ends the loop, and the items after it are not sent
+                ' to the trash.
+                For Each Node As CustomsItemNode In CheckedNodes
+                    If Await ydx.TrashFileFolder(Node._Path) Then L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Delete, String.Format("{0} <{1}> Deleted", Node._FileOrFolder, Node._Path), Nothing)
+                Next
+                L_status.Text = String.Format("[{0}] Item Successully Deleted", CheckedNodes.Count)
+            Catch ex As YandexException
+                ThrowError(ex.Message)
+            End Try
+            ProgressIndicator1.Stop()
+            Await RefreshAfterTaskFire2(tSK.DELETE, CheckedNodes, Nothing)
+        End If
+    End Sub
+
+    Private Async Sub RenameSelectedItem()
+        Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        Dim Extension As String = Path.GetExtension(SelectedNode._Path)
+        Dim RenameDialog As New _Rename()
+        With RenameDialog
+            .T_Ext.Text = Extension
+            .T_Ext.EnabledCalc = SelectedNode._FileOrFolder <> CustomsItemNode.TyPeEnum.Directory
+            ' Folders have no extension field, so their name is the last path segment. For
+            ' example, "/a/b/" gives "b".
+            .T_FileName.Text = If(SelectedNode._FileOrFolder <> CustomsItemNode.TyPeEnum.Directory, Path.GetFileNameWithoutExtension(SelectedNode._Path), SelectedNode._Path.TrimEnd("/"c).Split("/"c).Last())
+        End With
+        If RenameDialog.ShowDialog() = DialogResult.OK Then
+            ProgressIndicator1.Start()
+            Try
+                ' The new name is the name box joined with the extension box. For example,
+                ' "report" and ".pdf" give "report.pdf".
+                If Await ydx.RenameFileFolder(SelectedNode._Path, RenameDialog.T_FileName.Text & RenameDialog.T_Ext.Text) Then
+                    L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Rename, String.Format("{0} <{1}> Successully Renamed to: <{2}>", SelectedNode._FileOrFolder, SelectedNode._Path, RenameDialog.T_FileName.Text), Nothing)
+                    ' The root has no parent, so it refreshes itself.
+                    Dim ParentNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
+                    Await RefreshAfterTaskFire2(tSK.RENAME, New List(Of CustomsItemNode) From {ParentNode}, Nothing)
+                End If
+            Catch ex As YandexException
+                ThrowError(ex.Message)
+            End Try
+            ProgressIndicator1.Stop()
+        End If
+    End Sub
+
+    Private Async Sub UploadFromUrls()
+        Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        ' Uploads go into the selected folder, or into the folder that holds the selected
+        ' file.
+        Dim TargetNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Directory OrElse SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
+        Using UrlsDialog As New _AddUrls()
+            If UrlsDialog.ShowDialog() = DialogResult.OK AndAlso Not String.IsNullOrEmpty(UrlsDialog.L_Urls.Text) Then
+                Dim Urls As List(Of String) = UrlsDialog.T_UrlsLines.Lines.Select(Function(Line) Line.Trim()).ToList()
+                For Each Url As String In Urls
+                    ' Each URL has its own try, so one failed URL is reported and the loop
+                    ' moves on to the next.
+                    ProgressIndicator1.Start()
+                    Try
+                        ' A line of the form "url*name" saves the file under name. Without "*"
+                        ' the name is empty. Any text after a second "*" is ignored.
+                        Dim FileUrl As String = If(Url.Contains("*"), Url.Split("*"c)(0), Url)
+                        Dim FileName As String = If(Url.Contains("*"), Url.Split("*"c)(1), String.Empty)
+                        Dim UploadResult As JSONLink = Await ydx.UploadRemoteFile(FileUrl, TargetNode._Path, FileName, False)
+                        L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Upload, String.Format("File <{0}> Uploaded to <{1}>", FileUrl, TargetNode._Path), UploadResult.JobID)
+                        ' Only results that carry a job id are tracked as background tasks.
+                        If Not String.IsNullOrEmpty(UploadResult.JobID) Then FuncCore.AddAsynctask(UploadResult.JobID)
+                    Catch ex As YandexException
+                        ThrowError(ex.Message)
+                    End Try
+                    ProgressIndicator1.Stop()
+                Next
+            End If
+        End Using
+    End Sub
+
+    Private Async Sub ShareSelectedItem()
+        Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        Using UrlsDialog As New _AddUrls()
+            With UrlsDialog
+                .CB_Shorten.Visible = True
+                ProgressIndicator1.Start()
+                Try
+                    ' Metadata is read after publishing, so RootPublicUrl reflects the new
+                    ' share.
+                    Dim IsPublished As Boolean = Await ydx.Publish(SelectedNode._Path, True)
+                    Dim Metadata As JSONFilesandFolders = Await ydx.GetFileFolderMetadata(SelectedNode._Path, True, Nothing)
+                    .T_UrlsLines.Text = Metadata.RootPublicUrl
+                    L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Share, String.Format("{0} <{1}> Shared: <{2}>", SelectedNode._FileOrFolder, SelectedNode._Path, Metadata.RootPublicUrl), Nothing)
+                Catch ex As YandexException
+                    ThrowError(ex.Message)
+                End Try
+                ProgressIndicator1.Stop()
+            End With
+            ' Closing the dialog with OK returns without refreshing. Any other result
+            ' refreshes the parent.
+            If UrlsDialog.ShowDialog() = DialogResult.OK Then Exit Sub
+        End Using
+        Dim ParentNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
+        Await RefreshAfterTaskFire2(tSK.RENAME, New List(Of CustomsItemNode) From {ParentNode}, Nothing)
+    End Sub
+
+    Private Async Sub UnShareSelectedItem()
+        Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        ProgressIndicator1.Start()
+        Try
+            If Await ydx.Publish(SelectedNode._Path, False) Then
+                L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.UnShare, String.Format("{0} <{1}> UnShared", SelectedNode._FileOrFolder.ToString(), SelectedNode._Path), Nothing)
+                Dim ParentNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
+                Await RefreshAfterTaskFire2(tSK.UNSHARE, New List(Of CustomsItemNode) From {ParentNode}, Nothing)
+            End If
+        Catch ex As YandexException
+            ThrowError(ex.Message)
+        End Try
+        ProgressIndicator1.Stop()
+    End Sub
+
+    Private Async Sub SendToDownloadManager()
+        Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        Dim IdmTransmitter As New IDManLib.CIDMLinkTransmitterClass()
+        Dim Metadata As JSONFilesandFolders = Await ydx.GetFileFolderMetadata(SelectedNode._Path, True, "S")
+        ' Hands the file's direct URL to the download manager, using the node name as the file
+        ' name.
+        IdmTransmitter.SendLinkToIDM(Metadata.RootFileDirectUrl, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, SelectedNode._Name, 0)
+    End Sub
+
+    ''' <summary>
+    ''' The root cannot be copied, deleted, moved, renamed or used for a folder upload. New
+    ''' folders go only into the root or a folder. Files cannot be refreshed. Share and Unshare
+    ''' swap places according to _Shared.
+    ''' </summary>
+    Private Async Sub UpdateItemsMenuState()
+        Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        MB_Copy.Enabled = Not SelectedNode.IsRootNode
+        MB_Delete.Enabled = Not SelectedNode.IsRootNode
+        MB_Move.Enabled = Not SelectedNode.IsRootNode
+        MB_Rename.Enabled = Not SelectedNode.IsRootNode
+        MB_CreateNewFolder.Enabled = SelectedNode.IsRootNode OrElse SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Directory
+        MB_UploadFolder.Enabled = Not SelectedNode.IsRootNode
+        MB_Refresh.Enabled = SelectedNode._FileOrFolder <> CustomsItemNode.TyPeEnum.File
+        MB_SharePublic.Visible = Not SelectedNode._Shared
+        MB_UnShare.Visible = SelectedNode._Shared
+    End Sub
+
+    ''' <summary>
+    ''' Rows are filled by fixed index 0 to 10, so the dialog's list must contain those rows in
+    ''' this order.
+    ''' </summary>
+    Private Async Sub ShowAccountSummary()
+        Dim SummaryDialog As New _AccountSummary()
+        ProgressIndicator1.Start()
+        Dim UserInfo As JSON_UserInfo = Await ydx.UserInfo()
+        SummaryDialog.ListViewEmbeddedControls1.Items(0).SubItems(1).Text = UserInfo.user.display_name
+        SummaryDialog.ListViewEmbeddedControls1.Items(1).SubItems(1).Text = UserInfo.user.uid
+        SummaryDialog.ListViewEmbeddedControls1.Items(2).SubItems(1).Text = UserInfo.user.login
+        ' Row 3 shows a usage bar built from used and total space in place of text.
+        SummaryDialog.ListViewEmbeddedControls1.AddEmbeddedControl(SummaryDialog.CreateSegmentProgressBar(UserInfo.used_space, UserInfo.total_space, False), 1, 3)
+        SummaryDialog.ListViewEmbeddedControls1.Items(4).SubItems(1).Text = FuncCore.ConvSize(UserInfo.used_space)
+        SummaryDialog.ListViewEmbeddedControls1.Items(5).SubItems(1).Text = FuncCore.ConvSize(UserInfo.total_space)
+        SummaryDialog.ListViewEmbeddedControls1.Items(6).SubItems(1).Text = FuncCore.ConvSize(UserInfo.trash_size)
+        SummaryDialog.ListViewEmbeddedControls1.Items(7).SubItems(1).Text = CStr(UserInfo.unlimited_autoupload_enabled)
+        SummaryDialog.ListViewEmbeddedControls1.Items(8).SubItems(1).Text = UserInfo.max_file_size
+        SummaryDialog.ListViewEmbeddedControls1.Items(9).SubItems(1).Text = UserInfo.system_folders.applications
+        SummaryDialog.ListViewEmbeddedControls1.Items(10).SubItems(1).Text = If(UserInfo.is_paid, "Paid", "Free")
+        ProgressIndicator1.Stop()
+        SummaryDialog.ShowDialog()
+    End Sub
+
+End Class

@@ -1,0 +1,5 @@
+Namespace My
+    Partial Class MyApplication
+
+    End Class
+End Namespace

@@ -1,0 +1,111 @@
+Imports System.Net
+Imports System.Net.Http
+Imports System.Text
+Imports Newtonsoft
+
+Partial Public Class _AddUrls
+
+    Private Sub B_OK_Click(sender As Object, e As EventArgs) Handles B_OK.Click
+
+    End Sub
+
+    Private Sub _AddUrls_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        Me.Icon = MainForm.Icon
+        ' The title label covers part of the title panel and takes its mouse input, so each gets
+        ' its own drag helper to move this borderless form.
+        Dim Dr As New DragControl : With Dr
+            .TargetControl = P_TITLE
+            .MaximiseOnDoubleClick = False
+        End With
+        Dim Dr2 As New DragControl : With Dr2
+            .TargetControl = L_apptitle
+            .MaximiseOnDoubleClick = False
+        End With
+    End Sub
+
+    Private Async Sub CB_Shorten_CheckedChanged(sender As Object) Handles CB_Shorten.CheckedChanged
+        If CB_Shorten.Checked = True Then
+
+            Dim Lines As New List(Of String)
+            For Each Line In T_UrlsLines.Lines
+                If Line.Contains("*") Then
+                    Dim Finamee As String = LineFilename(Line)
+                    ' Cutting the star and file name out of the line leaves the bare link sent for
+                    ' shortening.
+                    Dim Lin As String = Line.Replace($"*{Finamee}", "")
+
+                    ' Each await finishes before the next line starts, so links are shortened one
+                    ' at a time and Lines keeps the input order.
+                    Dim GetShortent As String = Await POST_Create_ShortLink(Lin)
+
+                    If LineHaveFileName(Line) Then
+                        Line = $"*{GetShortent}*{Finamee}"
+                    Else
+                        Line = $"*{GetShortent}"
+                    End If
+
+                    Lines.Add(Line)
+                End If
+            Next
+            ' This replaces all the text in the box with the rebuilt lines.
+            T_UrlsLines.Text = $"{String.Join(vbNewLine, Lines)}"
+        End If
+    End Sub
+    Public Class JSONbitly
+        Public Property StatusCode As String
+        Public Property StatusTxt As String
+        Public Property Data As JSONbitlyData
+    End Class
+    Public Class JSONbitlyData
+        Public Property Url As String
+        Public Property Hash As String
+        Public Property GlobalHash As String
+        Public Property LongUrl As String
+        Public Property NewHash As String
+    End Class
+
+    ' https://dev.bitly.com/
+    ' https://dev.bitly.com/v4_documentation.html#operation/createBitlink
+
+
+    Private Shared Async Function POST_Create_ShortLink(ByVal Link As String) As Task(Of String)
+        Dim BitlyApiKey As String = ""
+
+        BitlyApiKey = "YOUR_BITLY_ACCESS_TOKEN"
+
+        Dim URL2 = $"https://api-ssl.bitly.com/v3/shorten?access_token={BitlyApiKey}&longUrl={Link}&format=txt"
+        Dim S As String
+        Dim LinkR As String
+        Dim POSTRUL As String = ""
+        Dim PostValues As String = ""
+        Dim encoding As UTF8Encoding = New UTF8Encoding()
+        Dim byte1 As Byte() = encoding.GetBytes(PostValues)
+
+        LINKCOLLECT.Clear()
+
+        Dim req = CType(HttpWebRequest.Create(POSTRUL), HttpWebRequest)
+
+        req.Method = "PoST"
+        req.ContentType = "application/x-www-form-urlencoded"
+        ' ContentLength must equal the number of bytes written to the request stream below, or the
+        ' request fails.
+        req.ContentLength = byte1.Length
+
+        Using stream = req.GetRequestStream()
+            stream.Write(byte1, 0, byte1.Length)
+        End Using
+
+        Dim resp = CType(req.GetResponse(), HttpWebResponse)
+        ' The whole response body is returned unparsed as the link.
+        Using sw As New IO.StreamReader(resp.GetResponseStream())
+            S = sw.ReadToEnd()
+
+            LinkR = $"{S}"
+
+        End Using
+
+        Return Await Task(Of String).Run(Function() LinkR)
+    End Function
+
+End Class
