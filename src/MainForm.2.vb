@@ -48,6 +48,7 @@ Partial Public Class MainForm
 
     Public Sub CreateDB()
         Try
+            IO.Directory.CreateDirectory(Application.StartupPath & "\Settings")
             Using DB As New LiteDB.LiteDatabase(Application.StartupPath & "\Settings\YDCdb.db")
                 Dim opt = DB.GetCollection(Of OptionsTable)("Options")
 
@@ -110,7 +111,7 @@ Partial Public Class MainForm
 
     Public Shared Function ConvSize(Size As String) As String
         ' Size is a byte count held as text; CDbl throws if it is not numeric.
-        Return DraviRioFunctions.Bytes_To_KbMbGb.SetBytes(CDbl(Size))
+        Return ISisFunctions.Bytes_To_KbMbGb.SetBytes(CDbl(Size))
     End Function
     Public Sub ThrowError(ErrorMsg As Object)
         ' The indicator is stopped before the modal message box, so it does not keep running while
@@ -119,4 +120,125 @@ Partial Public Class MainForm
         MsgBox(ErrorMsg)
         L_status.Text = CStr(ErrorMsg)
     End Sub
+
+    Private Sub b_cancelUpload_MouseHover(sender As Object, e As EventArgs)
+        B_cancelUpload.BackgroundImage = My.Resources.Delete_16
+    End Sub
+
+    Private Sub b_cancelUpload_MouseLeave(sender As Object, e As EventArgs)
+        B_cancelUpload.BackgroundImage = My.Resources.delete_13
+    End Sub
+
+    Private Sub b_cancelDownlod_MouseHover(sender As Object, e As EventArgs)
+        B_cancelDownlod.BackgroundImage = My.Resources.Delete_16
+    End Sub
+
+    Private Sub b_cancelDownlod_MouseLeave(sender As Object, e As EventArgs)
+        B_cancelDownlod.BackgroundImage = My.Resources.delete_13
+    End Sub
+
+    Private Sub TSB_Log_Click(sender As Object, e As EventArgs) Handles TSB_Log.Click
+        Using LogForm As New _Log
+            LogForm.ShowDialog()
+        End Using
+    End Sub
+
+    ''' <summary>Loads Node's children again; with ReloadParent the folder that holds Node.</summary>
+    Private Async Function RefreshAfterTaskFire(Node As CustomsItemNode, ReloadParent As Boolean) As Task
+        If ReloadParent AndAlso Node.ParentNode IsNot Nothing Then Node = DirectCast(Node.ParentNode, CustomsItemNode)
+        Node.Nodes.Clear()
+        B_LoadMore.Enabled = False
+        Await Get_FoldersFiles(Node, ReadOnlySettings.opt.LimitResults, 0)
+    End Function
+
+    ''' <summary>
+    ''' Refreshes the folders a task changed: the given nodes, or for DELETE the folders that held
+    ''' them, then Target when one is given.
+    ''' </summary>
+    Private Async Function RefreshAfterTaskFire2(Task As tSK, Nodes As List(Of CustomsItemNode), Target As CustomsItemNode) As Task
+        Dim Folders = If(Task = tSK.DELETE, Nodes.Select(Function(N) DirectCast(If(N.ParentNode, N), CustomsItemNode)), Nodes).Distinct().ToList()
+        If Target IsNot Nothing AndAlso Not Folders.Contains(Target) Then Folders.Add(Target)
+        For Each Folder In Folders
+            Await RefreshAfterTaskFire(Folder, False)
+        Next
+    End Function
+
+    ''' <summary>Shows the selected item's details, and its preview when it is an image and thumbnails are on.</summary>
+    Private Sub Properties()
+        Dim Node = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        PropertyGridEx1.SelectedObject = New ItemProperties(Node)
+        PictureBox2.Image = My.Resources.image_128
+        If ReadOnlySettings.opt.ShowImageThumbnail AndAlso ListOfImgExt.Contains(IO.Path.GetExtension(Node._Name).ToLower()) AndAlso Not String.IsNullOrEmpty(Node._PreviewUrl) Then
+            Using Client As New Net.WebClient, Stream As New IO.MemoryStream(Client.DownloadData(Node._PreviewUrl))
+                PictureBox2.Image = New Bitmap(Image.FromStream(Stream))
+            End Using
+        End If
+    End Sub
+
+    Private Sub ReportUPProgressChange(Report As ReportStatus)
+        ISProgressPar_Upload.Value = Report.ProgressPercentage
+        lbl_UploadStatus.Text = If(Report.TextStatus, String.Format("{0}/{1}", ConvSize(Report.BytesTransferred), ConvSize(Report.TotalBytes)))
+    End Sub
+
+    Private Sub ReportPercentChanged(Report As ExportToCloud.ReportStatus)
+        ISProgressPar_Upload.Value = Report.ProgressPercentage
+        lbl_UploadStatus.Text = If(Report.TextStatus, String.Format("{0}/{1}", ConvSize(Report.BytesTransferred), ConvSize(Report.TotalBytes)))
+    End Sub
 End Class
+
+''' <summary>The details of one item as the property grid shows them.</summary>
+Public Class ItemProperties
+    Private ReadOnly Node As CustomsItemNode
+    Public Sub New(Node As CustomsItemNode)
+        Me.Node = Node
+    End Sub
+    Public ReadOnly Property Name As String
+        Get
+            Return Node._Name
+        End Get
+    End Property
+    Public ReadOnly Property Path As String
+        Get
+            Return Node._Path
+        End Get
+    End Property
+    Public ReadOnly Property Type As CustomsItemNode.TyPeEnum
+        Get
+            Return Node._FileOrFolder
+        End Get
+    End Property
+    Public ReadOnly Property Size As String
+        Get
+            Return Node._Size_Str
+        End Get
+    End Property
+    Public ReadOnly Property ModifiedDate As String
+        Get
+            Return Node._ModifiedDate
+        End Get
+    End Property
+    Public ReadOnly Property CreatedDate As String
+        Get
+            Return Node._CreatedDate
+        End Get
+    End Property
+    Public ReadOnly Property PublicLink As String
+        Get
+            Return Node._SharesLink
+        End Get
+    End Property
+End Class
+
+''' <summary>Where Load More goes on: the next page of Root's items.</summary>
+Public Class Pageing
+    Public Property Limit As Integer
+    Public Property OffSet As Integer
+    Public Property Root As CustomsItemNode
+End Class
+
+Public Enum tSK
+    CREATE
+    DELETE
+    RENAME
+    UNSHARE
+End Enum

@@ -3,7 +3,6 @@ Imports YandexDiskSDK
 Imports YandexDiskSDK.JSON
 Imports System.IO
 
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
@@ -12,7 +11,7 @@ Partial Public Class MainForm
     ''' root. The client in ydx is replaced here, and every later call in this form goes through
     ''' it.
     ''' </summary>
-    Private Async Sub LoginToDisk()
+    Private Async Sub LoginToDisk() Handles B_login.Click
         Dim LoginDialog As New _login()
         If LoginDialog.ShowDialog() = DialogResult.OK Then
             GrandRoot.Nodes.Clear()
@@ -42,7 +41,9 @@ Partial Public Class MainForm
                 ' back.
                 LoginNode._UsedDate = DateTime.Now
                 ReadOnlySettings.CLoginAPI.Update.Yandex(LoginNode)
-                Await Core.Post_Opation(ReadOnlySettings.opt.FontSize, ReadOnlySettings.opt.FontName)
+                Await Core.Post_Opation({8, 10, 12}(ReadOnlySettings.opt.FontSize), ReadOnlySettings.opt.FontName)
+                TreeListView1.ImageList = Core.LstImg
+                TreeListView1.Font = Core.CostmFont
                 ' The root is the account itself: its path is "/" and its size is the
                 ' account's used space, not a sum of its children.
                 GrandRoot = New CustomsItemNode With {
@@ -70,7 +71,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Async Sub RefreshAllFolders()
+    Private Async Sub RefreshAllFolders() Handles TSB_refresh.Click
         ProgressIndicator1.Start()
         GrandRoot.Nodes.Clear()
         TreeListView1.Refresh()
@@ -148,7 +149,7 @@ Partial Public Class MainForm
         ProgressIndicator1.Stop()
     End Function
 
-    Private Async Sub LoadMoreItems()
+    Private Async Sub LoadMoreItems() Handles B_LoadMore.Click
         ' B_LoadMore is enabled only after its Tag holds a Pageing, so the cast has a value
         ' here.
         Dim Paging As Pageing = DirectCast(B_LoadMore.Tag, Pageing)
@@ -177,7 +178,7 @@ Partial Public Class MainForm
         ProgressIndicator1.Stop()
     End Sub
 
-    Private Async Sub RefreshSelectedFolder()
+    Private Async Sub RefreshSelectedFolder() Handles TreeListView1.MouseDoubleClick
         If TreeListView1.SelectedItems.Count > 0 Then
             Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
             ' Only folders with no loaded children are fetched. Folders that are already
@@ -374,7 +375,7 @@ Partial Public Class MainForm
     ''' folders go only into the root or a folder. Files cannot be refreshed. Share and Unshare
     ''' swap places according to _Shared.
     ''' </summary>
-    Private Async Sub UpdateItemsMenuState()
+    Private Async Sub UpdateItemsMenuState() Handles ContextMenuStrip2.Opening
         Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
         MB_Copy.Enabled = Not SelectedNode.IsRootNode
         MB_Delete.Enabled = Not SelectedNode.IsRootNode
@@ -391,7 +392,7 @@ Partial Public Class MainForm
     ''' Rows are filled by fixed index 0 to 10, so the dialog's list must contain those rows in
     ''' this order.
     ''' </summary>
-    Private Async Sub ShowAccountSummary()
+    Private Async Sub ShowAccountSummary() Handles L_UsageResult.Click
         Dim SummaryDialog As New _AccountSummary()
         ProgressIndicator1.Start()
         Dim UserInfo As JSON_UserInfo = Await ydx.UserInfo()

@@ -498,7 +498,6 @@ Partial Class MainForm
         '
         'PropertyGridEx1
         '
-        Me.PropertyGridEx1.DisabledItemForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(213, Byte), Integer))
         Me.PropertyGridEx1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PropertyGridEx1.HelpVisible = False
         Me.PropertyGridEx1.ImeMode = System.Windows.Forms.ImeMode.NoControl
@@ -508,7 +507,6 @@ Partial Class MainForm
         Me.PropertyGridEx1.Size = New System.Drawing.Size(209, 283)
         Me.PropertyGridEx1.TabIndex = 97
         Me.PropertyGridEx1.ToolbarVisible = False
-        Me.PropertyGridEx1.ViewBorderColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(250, Byte), Integer), CType(CType(254, Byte), Integer))
         Me.PropertyGridEx1.ViewForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(213, Byte), Integer))
         '
         'ToolStrip_Checked

@@ -108,4 +108,16 @@ Partial Public Class _AddUrls
         Return Await Task(Of String).Run(Function() LinkR)
     End Function
 
+    ''' <summary>The links sent for shortening, collected anew for each request.</summary>
+    Private Shared ReadOnly LINKCOLLECT As New List(Of String)
+
+    ''' <summary>The file name of a "url*name" line; empty when the line names none.</summary>
+    Private Shared Function LineFilename(Line As String) As String
+        Return If(Line.Contains("*"), Line.Substring(Line.LastIndexOf("*"c) + 1), String.Empty)
+    End Function
+
+    Private Shared Function LineHaveFileName(Line As String) As Boolean
+        Return LineFilename(Line) <> String.Empty
+    End Function
+
 End Class
