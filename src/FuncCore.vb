@@ -31,6 +31,7 @@ Public Module FuncCore
         Dim menu As New ContextMenuStrip
         menu.Items.Add(String.Format("Get {0} token (one year)", Service), Nothing, Sub() Process.Start(Url))
         menu.Items.Add("Copy the link", Nothing, Sub() Clipboard.SetText(Url))
+        Box.Button.ContextMenuStrip = menu
         menu.Show(Box.Button, New Point(0, Box.Button.Height))
         Return menu
     End Function

@@ -101,9 +101,12 @@ Partial Public Class MainForm
     Public Shared Function Status(ByVal Control As Label) As Task
         Return Task.Run(Sub()
                             ' The index runs from 0 to 1001, so PROGRESSTEXTS needs at least 1002
-                            ' entries; at 200 ms per step the loop lasts about 200 seconds.
+                            ' entries; at 200 ms per step the loop lasts about 200 seconds. The
+                            ' label is set on its own thread, and the loop ends with its window.
                             For i% = -1 To 1000
-                                Control.Text = "WAIT " & PROGRESSTEXTS(i + 1)
+                                If Control.IsDisposed Then Exit For
+                                Dim Text = "WAIT " & PROGRESSTEXTS(i + 1)
+                                Control.BeginInvoke(Sub() Control.Text = Text)
                                 System.Threading.Thread.Sleep(200)
                             Next
                         End Sub)

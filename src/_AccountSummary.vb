@@ -37,6 +37,8 @@ Public Class ListViewEmbeddedControls
 
     Protected Overrides Sub OnLayout(e As LayoutEventArgs)
         MyBase.OnLayout(e)
+        ' The base constructor lays the list out before Embedded is made.
+        If Embedded Is Nothing Then Return
         For Each cell In Embedded
             Dim row = Items(cell.Item3).Bounds
             Dim left = Columns.Cast(Of ColumnHeader)().Take(cell.Item2).Sum(Function(c) c.Width)

@@ -62,7 +62,7 @@ Public Class _LoginsHistory
             ' Clicking the OK image picks that login. LoginNode is set before DialogResult because
             ' setting DialogResult closes the modal dialog, and the caller reads LoginNode
             ' afterwards.
-            Case Me.DataGridView1.Columns("Col_OK").Index
+            Case Me.DataGridView1.Columns("Col_ok").Index
 
                 LoginNode = ReadOnlySettings.CLoginAPI.Select.ByID.Yandex(CInt(theRow.Cells("ID").Value))
 

@@ -65,12 +65,21 @@ Public Module Harness
         Loop While DateTime.Now < Until
     End Sub
 
+    ''' <summary>What an Answer's action threw; WaitUntil throws it on.</summary>
+    Public AnswerError As Exception
+
     Public Sub WaitUntil(Condition As Func(Of Boolean), Optional Seconds As Integer = 20)
         Dim Until = DateTime.Now.AddSeconds(Seconds)
-        While Not Condition()
+        Do
+            If AnswerError IsNot Nothing Then
+                Dim Thrown = AnswerError
+                AnswerError = Nothing
+                Throw New Exception("an answer to a dialog failed", Thrown)
+            End If
+            If Condition() Then Exit Do
             If DateTime.Now > Until Then Throw New TimeoutException("condition not met")
             Pump(20)
-        End While
+        Loop
     End Sub
 
     ''' <summary>Runs Action once on the first open form of type T, from a timer, while a modal loop runs.</summary>
@@ -81,24 +90,35 @@ Public Module Harness
                                  If Found Is Nothing Then Return
                                  Tmr.Stop()
                                  Tmr.Dispose()
-                                 Action(Found)
+                                 Try
+                                     Action(Found)
+                                 Catch ex As Exception
+                                     AnswerError = ex
+                                     Found.Close()
+                                 End Try
                              End Sub
         Tmr.Start()
     End Sub
 
-    ''' <summary>The text of the next message box, which is then closed with Result.</summary>
-    Public Function MessageText(Optional Result As DialogResult = DialogResult.OK) As Func(Of String)
-        Dim Text As String = Nothing
+    ''' <summary>
+    ''' The texts of the next message boxes, filled as they come; each is answered with the next of
+    ''' Results (OK when none are given).
+    ''' </summary>
+    Public Function Messages(ParamArray Results As DialogResult()) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Answered As New HashSet(Of Form)
+        If Results.Length = 0 Then Results = {DialogResult.OK}
         Dim Tmr As New Timer With {.Interval = 50}
         AddHandler Tmr.Tick, Sub()
-                                 Dim Box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.GetType().Name = "MessageBoxForm" AndAlso F.Visible)
+                                 Dim Box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.GetType().Name = "MessageBoxForm" AndAlso F.Visible AndAlso Not Answered.Contains(F))
                                  If Box Is Nothing Then Return
-                                 Tmr.Stop()
-                                 Text = CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
-                                 Box.DialogResult = Result
+                                 Answered.Add(Box)
+                                 Texts.Add(CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box)))
+                                 Box.DialogResult = Results(Texts.Count - 1)
+                                 If Texts.Count = Results.Length Then Tmr.Stop()
                              End Sub
         Tmr.Start()
-        Return Function() Text
+        Return Texts
     End Function
 
     ''' <summary>Signs in through the login dialog with Token, and waits for Home's first page.</summary>
@@ -112,6 +132,31 @@ Public Module Harness
         WaitUntil(Function() Form.TSB_refresh.Enabled)
         WaitUntil(Function() Form.GrandRoot.Nodes.Count > 0)
         Return Form
+    End Function
+
+    ''' <summary>Raises a control's protected On... method, as the user's mouse would.</summary>
+    Public Sub Raise(Target As Control, Method As String, Args As EventArgs)
+        Target.GetType().GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Args.GetType()}, Nothing).Invoke(Target, {Args})
+    End Sub
+
+    ''' <summary>Selects Node and double-clicks it, then waits until the program is idle.</summary>
+    Public Sub DoubleClick(Form As MainForm, Node As CustomsItemNode)
+        Node.Selected = True
+        Raise(Form.TreeListView1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+        Idle(Form)
+    End Sub
+
+    ''' <summary>Waits until the progress indicator has stopped.</summary>
+    Public Sub Idle(Form As MainForm)
+        Pump(100)
+        WaitUntil(Function() Not Form.ProgressIndicator1.IsRunning)
+    End Sub
+
+    ''' <summary>The log entries of Settings/Log.db.</summary>
+    Public Function LogEntries() As List(Of LoggingTable)
+        Using DB As New LiteDB.LiteDatabase(Path.Combine(SettingsFolder(), "Log.db"))
+            Return DB.GetCollection(Of LoggingTable)("Log").FindAll().ToList()
+        End Using
     End Function
 
     ''' <summary>The node in Parent's children (Home when Nothing) whose name is Name.</summary>

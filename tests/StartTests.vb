@@ -1,12 +1,7 @@
 Imports System.IO
-Imports System.Reflection
 Imports YandexDiskClient
 
 Public Class StartTests
-    Private Shared Sub Raise(Target As Control, Method As String, Args As EventArgs)
-        GetType(Control).GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {Args})
-    End Sub
-
     <Fact>
     Public Sub FirstStartMakesOptionsAndShowsEmptyTree()
         CloseMain()
