@@ -202,7 +202,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Async Sub CreateFolderInSelected()
+    Private Async Sub CreateFolderInSelected() Handles MB_CreateNewFolder.Click
         ' Expects a selected row. The same holds for every action below that reads
         ' SelectedItems(0).
         Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
@@ -224,7 +224,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Async Sub DeleteSelectedItem()
+    Private Async Sub DeleteSelectedItem() Handles MB_Delete.Click
         Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
         If MessageBox.Show(String.Format("Are you sure about deleting [{0}] . ?", SelectedNode._Name), "Deleting", MessageBoxButtons.YesNo) = DialogResult.Yes Then
             ProgressIndicator1.Start()
@@ -240,7 +240,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Async Sub DeleteCheckedItems()
+    Private Async Sub DeleteCheckedItems() Handles DeleteAllCheckedItems.Click
         Dim CheckedNodes As List(Of CustomsItemNode) = TreeListView1.CheckedItems.Cast(Of Object)().Select(Function(Item) DirectCast(Item, CustomsItemNode)).ToList()
         ' With nothing checked, no prompt is shown.
         If Not CheckedNodes.Any() Then Exit Sub
@@ -261,7 +261,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Async Sub RenameSelectedItem()
+    Private Async Sub RenameSelectedItem() Handles MB_Rename.Click
         Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
         Dim Extension As String = Path.GetExtension(SelectedNode._Path)
         Dim RenameDialog As New _Rename()
@@ -288,6 +288,43 @@ Partial Public Class MainForm
             End Try
             ProgressIndicator1.Stop()
         End If
+    End Sub
+
+    Private Sub MB_CopyMove_Click(sender As Object, e As EventArgs) Handles MB_Copy.Click, MB_Move.Click
+        CopyOrMoveItems(New List(Of CustomsItemNode) From {DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)}, sender Is MB_Move)
+    End Sub
+
+    Private Sub CopyMoveAllCheckedItems_Click(sender As Object, e As EventArgs) Handles CopyAllCheckedItems.Click, MoveAllCheckedItems.Click
+        CopyOrMoveItems(TreeListView1.CheckedItems.Cast(Of CustomsItemNode)().ToList(), sender Is MoveAllCheckedItems)
+    End Sub
+
+    ''' <summary>
+    ''' Lists Nodes in the _Move window, Move setting its toggle; once its Start has run, the folder
+    ''' they went to is refreshed, and after a move the folders they left.
+    ''' </summary>
+    Private Sub CopyOrMoveItems(Nodes As List(Of CustomsItemNode), Move As Boolean)
+        If Not Nodes.Any() Then Exit Sub
+        Using MoveDialog As New _Move()
+            MoveDialog.Togle_CopyMove.Checked = Move
+            For Each Node In Nodes
+                MoveDialog.DataGridView1.Rows.Add(Node._Path, Node._Name, Node._FileOrFolder)
+            Next
+            If MoveDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
+            Dim Target = FlattenTree(TreeListView1).FirstOrDefault(Function(N) N._Path = MoveDialog._RootPath AndAlso N._FileOrFolder <> CustomsItemNode.TyPeEnum.File)
+            If MoveDialog.Togle_CopyMove.Checked Then
+                For Each Source In Nodes.Select(Function(N) DirectCast(N.ParentNode, CustomsItemNode)).Distinct().Where(Function(N) N IsNot Target).ToList()
+                    RefreshAfterMove(Source)
+                Next
+                If Target IsNot Nothing Then RefreshAfterMove(Target)
+            ElseIf Target IsNot Nothing Then
+                RefreshAfterCopy(Target)
+            End If
+        End Using
+    End Sub
+
+    Private Sub B_About_Click(sender As Object, e As EventArgs) Handles B_About.Click
+        Dim Program = GetType(MainForm).Assembly.GetName()
+        MsgBox(String.Format("{0} {1}", Program.Name, Program.Version), MsgBoxStyle.Information, "About")
     End Sub
 
     Private Async Sub UploadFromUrls()

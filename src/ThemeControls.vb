@@ -595,8 +595,8 @@ End Class
 
 Public Class GoogleMDToggle
     Inherits CheckBox
-    Public Property EllipseBorderColor As Color
-    Public Property EllipseColor As Color
+    Public Property EllipseBorderColor As String
+    Public Property EllipseColor As String
 End Class
 
 Public Class ColoredTrackbar

@@ -4,51 +4,24 @@ Imports YandexDiskClient.YandexDiskSDK
 Imports YandexDiskClient.YandexDiskSDK.JSON
 Imports YandexDiskClient.YandexDiskSDK.Settings
 Imports DeQmaTechThemeBase.TreeView.VistaTreeView
+Imports YandexDiskSDK.utilitiez
+Imports YandexDiskSDK
+Imports YandexDiskSDK.JSON
 
 ''' <summary>
 ''' Dialog for picking a remote destination folder; the grid lets each item get a new name while its
 ''' extension is kept.
 ''' </summary>
-Public Class _Move
+Partial Public Class _Move
 
     Public Property _RootPath As String
 
-#Region "      Get_Folders_Async"
-    ''' <summary>
-    ''' Parses All Folders Recursivly and Adds them to <see cref="VistaNode"></see>  
-    ''' </summary>
-    ''' <param name="RootNode">Your <see cref="VistaNode"></see> where this will be Added </param>
-    ''' <param name="_LOop">Set it to <c>False</c> at first Call ! This parameter tells the routine if it should build only the first Level.</param>
-    ''' <remarks>RESTRICTIONS !
-    ''' Works only on Root level Folders !
-    ''' Only 1 Level Folders are getting parsed !</remarks>
-    Friend Async Function Get_Folders(ByVal RootNode As VistaNode, ByVal _LOop As Boolean) As Task
-        Dim jtrw As JSONTree
-
-        ' An empty _RootPath loads the disk root; any other value lists that folder's contents.
-        If Me._RootPath = "" Then
-            jtrw = Await EC.myDisk.Get_JSON_Root_Async(YandexDiskSDK.CancellationTokens.Cancel_ALLWorkers.Token)
-        Else
-            jtrw = Await EC.myDisk.Get_JSON_openNode_Async(Me._RootPath, CancellationTokens.Cancel_ALLWorkers.Token)
-        End If
-
-        'foreach Folder
-        For Each itm In jtrw._embedded.Items
-            Await Threading.Tasks.Task.Delay(0)
-            ' Only folders become nodes; files in the listing are skipped.
-            If itm.Type = "dir" Then
-                RootNode.Nodes.Add(MaKeSingleNode(itm))
-            End If
-        Next
-
-    End Function
-#End Region
 
 #Region "      MakeSingleNode"
     Public Function MaKeSingleNode(ByVal itm As JSON_Item) As VistaNode
         Dim NewNode As New VistaNode
         NewNode.Text = itm.Name
-        ' The Tag holds the remote path, which a double-click reads back as the folder to open.
+        ' The Tag holds the remote path, which a click reads back as the folder to open.
         NewNode.Tag = itm.Path
         NewNode.ImageIndex = 1
 
@@ -56,55 +29,6 @@ Public Class _Move
     End Function
 #End Region
 
-
-    Private Async Sub _Move_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-
-        B_Start.BackColor = SelectedBrowser.Colors.ButtonBgColor
-        B_Start.ForeColor = SelectedBrowser.Colors.ButtonTextColor
-        P_TITLE.BackColor = SelectedBrowser.Colors.BG_Folders
-        L_apptitle.ForeColor = SelectedBrowser.Colors.ButtonBgColor
-
-        VistaTreeView1.BackColor = SelectedBrowser.Colors.BG_Folders_List
-        VistaTreeView1.NodeBaseColor = SelectedBrowser.Colors.BG_Folders_List
-        VistaTreeView1.NodeColor = SelectedBrowser.Colors.Font_Folders_List
-
-
-        P_TITLE.BackColor = SelectedBrowser.Colors.BG_Folders
-        L_apptitle.ForeColor = SelectedBrowser.Colors.ButtonBgColor
-        P_u.BackColor = SelectedBrowser.Colors.ButtonBgColor
-        P_d.BackColor = SelectedBrowser.Colors.ButtonBgColor
-        P_l.BackColor = SelectedBrowser.Colors.ButtonBgColor
-        P_r.BackColor = SelectedBrowser.Colors.ButtonBgColor
-
-
-        VistaTreeView1.Nodes.Clear()
-
-        Cursor = Cursors.WaitCursor
-        Await Get_Folders(VistaTreeView1, False)
-        Cursor = Cursors.Default
-    End Sub
-
-    ''' <summary>
-    ''' Double Click = Open Folder or Selectthis Folder
-    ''' </summary>
-    ''' <param name="sender"></param>
-    ''' <param name="e"></param>
-    ''' <remarks></remarks> 
-    Private Async Sub VistaTreeView1_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles VistaTreeView1.MouseDoubleClick
-        If Not VistaTreeView1.SelectedNode Is Nothing Then
-            Cursor = Cursors.WaitCursor
-            ' Existing children are cleared first, so opening a folder again replaces its
-            ' subfolders instead of adding duplicates.
-            VistaTreeView1.SelectedNode.Nodes.Clear()
-            If IsNothing(VistaTreeView1.SelectedNode.Tag) Then Exit Sub
-            ' This overwrites the shared _RootPath, so Get_Folders lists whichever folder was
-            ' opened last.
-            _RootPath = VistaTreeView1.SelectedNode.Tag.ToString
-            Await Get_Folders(VistaTreeView1.SelectedNode, True)
-            VistaTreeView1.SelectedNode.Toggle()
-            Cursor = Cursors.Default
-        End If
-    End Sub
 
     Private Sub DataGridView1_CellBeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs) Handles DataGridView1.CellBeginEdit
         Dim itmPath = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
@@ -132,5 +56,104 @@ Public Class _Move
     ''' edited at a time.
     ''' </summary>
     Private Property OriginalExtension As String = String.Empty
+
+    Private Async Sub Move_Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Icon = MainForm.Icon
+        Dim dr1 As New DragControl
+
+        dr1.TargetControl = P_TITLE
+        dr1.MaximiseOnDoubleClick = False
+
+        Dim dr2 As New DragControl
+
+        dr2.TargetControl = L_apptitle
+        dr2.MaximiseOnDoubleClick = False
+
+        VistaTreeView1.ImageList = MainForm.TreeListView1.ImageList
+        Dim rootnode As New VistaNode
+        rootnode.Text = "Home"
+        ' The Tag holds the remote path that Get_Folders lists, so the root node must carry "/".
+        rootnode.Tag = "/"
+        VistaTreeView1.Nodes.Add(rootnode)
+        Await Get_Folders(rootnode)
+
+    End Sub
+
+    ''' <summary>
+    ''' Adds each remote folder under the node's Tag path as a child node; with recursive set it
+    ''' descends into each one. Service errors are shown, and the node still expands afterwards.
+    ''' </summary>
+    Private Async Function Get_Folders(RootNode As VistaNode, Optional recursive As Boolean = False) As Task
+
+        ProgressIndicator1.Start()
+
+        Try
+
+            Dim jsonfilesandfolders As JSONFilesandFolders = Await MainForm.ydx.ListAllFilesAndFolders(RootNode.Tag, Fields.items__grouping, 0, 0, True, Nothing, Sort.[_name])
+            For Each fi In jsonfilesandfolders.FoldersList
+                Dim nodo = MaKeSingleNode(fi)
+                RootNode.Nodes.Add(nodo)
+                nodo.ImageIndex = 1
+
+                If recursive = True Then
+                    Await Get_Folders(nodo, True)
+                End If
+            Next
+
+        Catch ex As YandexException
+            MainForm.ThrowError(ex.Message)
+        End Try
+        RootNode.Expand()
+        ProgressIndicator1.Stop()
+    End Function
+
+    Private Async Sub VistaTreeView1_MouseUp(sender As Object, e As MouseEventArgs) Handles VistaTreeView1.MouseUp
+        If VistaTreeView1.SelectedNode.IsSelected Then
+            Dim selnode As VistaNode = CType(VistaTreeView1.SelectedNode, VistaNode)
+            ProgressIndicator1.Start()
+            ' Cleared first so a repeated click reloads the children rather than appending
+            ' duplicates.
+            selnode.Nodes.Clear()
+            Await Get_Folders(selnode)
+            ProgressIndicator1.Stop()
+            ' Both branches collapse then expand, so the node always ends expanded with its fresh
+            ' children.
+            If selnode.IsExpanded = True Then
+                selnode.Collapse()
+                selnode.Expand()
+            Else
+                selnode.Collapse()
+                selnode.Expand()
+            End If
+        End If
+    End Sub
+
+
+    ''' <summary>
+    ''' Copies, or with the toggle on moves, each listed item into the folder chosen in the tree under its
+    ''' new name; the dialog closes with OK once all are done, and _RootPath is that folder.
+    ''' </summary>
+    Private Async Sub B_Start_Click(sender As Object, e As EventArgs) Handles B_Start.Click
+        If VistaTreeView1.SelectedNode Is Nothing Then Exit Sub
+        _RootPath = VistaTreeView1.SelectedNode.Tag.ToString
+        ProgressIndicator1.Start()
+        Try
+            For Each Row As DataGridViewRow In DataGridView1.Rows
+                Dim Source = CStr(Row.Cells("Col_Path").Value)
+                Dim Destination = _RootPath.TrimEnd("/"c) & "/" & CStr(Row.Cells("Col_NewNam").Value)
+                If Togle_CopyMove.Checked Then
+                    Await MainForm.ydx.MoveFileFolder(Source, Destination, CB_Overwrite.Checked)
+                    FuncCore.Logging(LoggingTable.LoggingEnum.Move, String.Format("<{0}> Moved to <{1}>", Source, Destination), Nothing)
+                Else
+                    Await MainForm.ydx.CopyFileFolder(Source, Destination, CB_Overwrite.Checked)
+                    FuncCore.Logging(LoggingTable.LoggingEnum.Copy, String.Format("<{0}> Copied to <{1}>", Source, Destination), Nothing)
+                End If
+            Next
+            DialogResult = DialogResult.OK
+        Catch ex As YandexException
+            MainForm.ThrowError(ex.Message)
+        End Try
+        ProgressIndicator1.Stop()
+    End Sub
 
 End Class

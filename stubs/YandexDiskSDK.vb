@@ -154,6 +154,8 @@ Namespace YandexDiskSDK
         Function CreateNewFolder(Path As String, FolderName As String) As Task(Of Boolean)
         Function TrashFileFolder(Path As String) As Task(Of Boolean)
         Function RenameFileFolder(Path As String, NewName As String) As Task(Of Boolean)
+        Function CopyFileFolder(Path As String, Destination As String, Overwrite As Boolean) As Task(Of Boolean)
+        Function MoveFileFolder(Path As String, Destination As String, Overwrite As Boolean) As Task(Of Boolean)
         Function Publish(Path As String, Share As Boolean) As Task(Of Boolean)
         Function UploadRemoteFile(Url As String, Path As String, FileName As String, DisableRedirects As Boolean) As Task(Of JSON.JSONLink)
         Function CopyingMovingDeletingUrluploadingOperationStatus(JobID As String) As Task(Of JSON.JSONOperationStatus)
@@ -345,6 +347,41 @@ Namespace YandexDiskSDK
                                 MoveItem(item, target)
                                 Return True
                             End Function)
+        End Function
+
+        ''' <summary>Copies or moves the item at Path to the service path Destination, its new name included.</summary>
+        Protected Function Transfer(Path As String, Destination As String, Overwrite As Boolean, Move As Boolean) As Task(Of Boolean)
+            Return Task.Run(Function()
+                                Dim item = Existing(Path)
+                                Dim target = LocalPath(Destination)
+                                If Not IO.Directory.Exists(IO.Path.GetDirectoryName(target)) Then Throw New YandexException("DiskPathDoesntExistsError: Specified path doesn't exist.")
+                                If (target & IO.Path.DirectorySeparatorChar).StartsWith(item.FullName & IO.Path.DirectorySeparatorChar) Then Throw New YandexException("DiskResourceLockedError: The resource can't be put inside itself.")
+                                If IO.Directory.Exists(target) OrElse IO.File.Exists(target) Then
+                                    If Not Overwrite Then Throw Clash(ServicePath(target))
+                                    If IO.Directory.Exists(target) Then IO.Directory.Delete(target, True) Else IO.File.Delete(target)
+                                End If
+                                If Move Then MoveItem(item, target) Else CopyItem(item, target)
+                                Return True
+                            End Function)
+        End Function
+
+        Protected Shared Sub CopyItem(item As FileSystemInfo, target As String)
+            If TypeOf item Is FileInfo Then
+                IO.File.Copy(item.FullName, target)
+                Return
+            End If
+            IO.Directory.CreateDirectory(target)
+            For Each child In CType(item, DirectoryInfo).GetFileSystemInfos()
+                CopyItem(child, IO.Path.Combine(target, child.Name))
+            Next
+        End Sub
+
+        Public Function CopyFileFolder(Path As String, Destination As String, Overwrite As Boolean) As Task(Of Boolean) Implements IClient.CopyFileFolder
+            Return Transfer(Path, Destination, Overwrite, False)
+        End Function
+
+        Public Function MoveFileFolder(Path As String, Destination As String, Overwrite As Boolean) As Task(Of Boolean) Implements IClient.MoveFileFolder
+            Return Transfer(Path, Destination, Overwrite, True)
         End Function
 
         ''' <summary>Shares the item with a new public key, or takes its key away.</summary>

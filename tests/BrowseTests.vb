@@ -23,7 +23,7 @@ Public Class BrowseTests
         Assert.Equal("disk:/Many", Form.CrumbEX1.FullPath)
 
         File.WriteAllText(Path.Combine(AccountDisk(), "Many", "a.txt"), "n")
-        Many.Selected = True
+        Pick(Many)
         Form.MB_Refresh.PerformClick()
         Idle(Form)
         Assert.Contains(Many.Nodes.Cast(Of CustomsItemNode), Function(N) N._Name = "a.txt")
@@ -40,7 +40,7 @@ Public Class BrowseTests
     Public Sub ContextMenuFollowsSelectedItem()
         Dim Form = SignIn()
         Dim Readme = NodeNamed(Form, "readme.txt")
-        Readme.Selected = True
+        Pick(Readme)
         Raise(Form.TreeListView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
         Assert.Equal("readme.txt", Form.TheSelectedNodeNameToolStripMenuItem.Text)
         Form.ContextMenuStrip2.Show(Form, New Drawing.Point(10, 10))
@@ -49,7 +49,7 @@ Public Class BrowseTests
         Assert.False(Form.MB_CreateNewFolder.Enabled)
         Assert.False(Form.MB_Refresh.Enabled)
         Form.ContextMenuStrip2.Close()
-        Form.GrandRoot.Selected = True
+        Pick(Form.GrandRoot)
         Form.ContextMenuStrip2.Show(Form, New Drawing.Point(10, 10))
         Pump()
         Assert.False(Form.MB_Rename.Enabled)
@@ -61,7 +61,7 @@ Public Class BrowseTests
     <Fact>
     Public Sub PropertiesShowDetailsAndImagePreview()
         Dim Form = SignIn()
-        NodeNamed(Form, "photo.png").Selected = True
+        Pick(NodeNamed(Form, "photo.png"))
         Pump()
         Assert.Equal("photo.png", DirectCast(Form.PropertyGridEx1.SelectedObject, ItemProperties).Name)
         Assert.Equal(New Drawing.Size(4, 4), Form.PictureBox2.Image.Size)

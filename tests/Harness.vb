@@ -34,6 +34,7 @@ Public Module Harness
             File.WriteAllText(Path.Combine(disk, "Many", String.Format("f{0:00}.txt", i)), New String("x"c, i))
         Next
         Environment.SetEnvironmentVariable("YANDEX_DISK_ROOT", DiskRoot)
+        File.Delete(Path.Combine(SettingsFolder(), "Log.db"))
     End Sub
 
     Public Function SettingsFolder() As String
@@ -42,11 +43,32 @@ Public Module Harness
 
     ''' <summary>The program's main window, shown, as the program's start makes it.</summary>
     Public Function Main() As MainForm
+        StartJanitor()
         Dim Form = YandexDiskClient.My.MyProject.Forms.MainForm
         If Not Form.Visible Then Form.Show()
         Pump()
         Return Form
     End Function
+
+    ''' <summary>Message boxes that no test answered within three seconds, closed by the janitor.</summary>
+    Public ReadOnly Unanswered As New List(Of String)
+    <ThreadStatic> Private Janitor As Timer
+    Private ReadOnly Seen As New Dictionary(Of Form, DateTime)
+
+    ''' <summary>Closes message boxes left over from a finished test's late work, so no run hangs on one.</summary>
+    Private Sub StartJanitor()
+        If Janitor IsNot Nothing Then Return
+        Janitor = New Timer With {.Interval = 500}
+        AddHandler Janitor.Tick, Sub()
+                                     For Each Box In Application.OpenForms.Cast(Of Form).Where(Function(F) F.GetType().Name = "MessageBoxForm" AndAlso F.Visible).ToList()
+                                         If Not Seen.ContainsKey(Box) Then Seen(Box) = DateTime.Now
+                                         If DateTime.Now - Seen(Box) < TimeSpan.FromSeconds(3) Then Continue For
+                                         Unanswered.Add(CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box)))
+                                         Box.DialogResult = DialogResult.Cancel
+                                     Next
+                                 End Sub
+        Janitor.Start()
+    End Sub
 
     ''' <summary>Closes the main window and forgets it, so the next Main() is a new start.</summary>
     Public Sub CloseMain()
@@ -83,10 +105,10 @@ Public Module Harness
     End Sub
 
     ''' <summary>Runs Action once on the first open form of type T, from a timer, while a modal loop runs.</summary>
-    Public Sub Answer(Of T As Form)(Action As Action(Of T))
+    Public Sub Answer(Of T As Form)(Action As Action(Of T), Optional Title As String = Nothing)
         Dim Tmr As New Timer With {.Interval = 50}
         AddHandler Tmr.Tick, Sub()
-                                 Dim Found = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(F) F.Visible)
+                                 Dim Found = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(F) F.Visible AndAlso (Title Is Nothing OrElse F.Text = Title))
                                  If Found Is Nothing Then Return
                                  Tmr.Stop()
                                  Tmr.Dispose()
@@ -121,6 +143,24 @@ Public Module Harness
         Return Texts
     End Function
 
+    ''' <summary>Answers the next file dialog titled Title: types Name in its file name box and confirms.</summary>
+    Public Sub AnswerFileDialog(Title As String, Name As String)
+        Answer(Of Form)(Sub(D)
+                            Dim All = Descendants(D)
+                            All.OfType(Of ComboBox).First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown).Text = Name
+                            All.OfType(Of Button).First(Function(B) B.Text = "Save" OrElse B.Text = "Open").PerformClick()
+                        End Sub, Title)
+    End Sub
+
+    Public Function Descendants(Parent As Control) As List(Of Control)
+        Dim All As New List(Of Control)
+        For Each Child As Control In Parent.Controls
+            All.Add(Child)
+            All.AddRange(Descendants(Child))
+        Next
+        Return All
+    End Function
+
     ''' <summary>Signs in through the login dialog with Token, and waits for Home's first page.</summary>
     Public Function SignIn(Optional WithToken As String = Token) As MainForm
         Dim Form = Main()
@@ -141,15 +181,27 @@ Public Module Harness
 
     ''' <summary>Selects Node and double-clicks it, then waits until the program is idle.</summary>
     Public Sub DoubleClick(Form As MainForm, Node As CustomsItemNode)
-        Node.Selected = True
+        Pick(Node)
         Raise(Form.TreeListView1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
         Idle(Form)
     End Sub
 
+    ''' <summary>Makes Node the one selected row, as a click does.</summary>
+    Public Sub Pick(Node As CustomsItemNode)
+        For Each Item In Node.ListView.SelectedItems.Cast(Of ListViewItem).ToList()
+            Item.Selected = False
+        Next
+        Node.Selected = True
+    End Sub
+
     ''' <summary>Waits until the progress indicator has stopped.</summary>
     Public Sub Idle(Form As MainForm)
-        Pump(100)
-        WaitUntil(Function() Not Form.ProgressIndicator1.IsRunning)
+        Dim Quiet = 0
+        WaitUntil(Function()
+                      Pump(50)
+                      Quiet = If(Form.ProgressIndicator1.IsRunning, 0, Quiet + 1)
+                      Return Quiet >= 6
+                  End Function)
     End Sub
 
     ''' <summary>The log entries of Settings/Log.db.</summary>
