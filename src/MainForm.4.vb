@@ -299,19 +299,39 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Lists Nodes in the _Move window, Move setting its toggle; once its Start has run, the folder
-    ''' they went to is refreshed, and after a move the folders they left.
+    ''' Lists Nodes in the _Move window, Move setting its toggle. Once it closes with OK, each item is
+    ''' copied, or with the toggle on moved, into the folder opened last in its tree under its new name;
+    ''' then the folder they went to is refreshed, and after a move the folders they left.
     ''' </summary>
-    Private Sub CopyOrMoveItems(Nodes As List(Of CustomsItemNode), Move As Boolean)
+    Private Async Sub CopyOrMoveItems(Nodes As List(Of CustomsItemNode), Move As Boolean)
         If Not Nodes.Any() Then Exit Sub
         Using MoveDialog As New _Move()
             MoveDialog.Togle_CopyMove.Checked = Move
             For Each Node In Nodes
                 MoveDialog.DataGridView1.Rows.Add(Node._Path, Node._Name, Node._FileOrFolder)
             Next
-            If MoveDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
-            Dim Target = FlattenTree(TreeListView1).FirstOrDefault(Function(N) N._Path = MoveDialog._RootPath AndAlso N._FileOrFolder <> CustomsItemNode.TyPeEnum.File)
-            If MoveDialog.Togle_CopyMove.Checked Then
+            If MoveDialog.ShowDialog() <> DialogResult.OK OrElse String.IsNullOrEmpty(MoveDialog._RootPath) Then Exit Sub
+            Dim TargetPath = MoveDialog._RootPath
+            Move = MoveDialog.Togle_CopyMove.Checked
+            ProgressIndicator1.Start()
+            Try
+                For Each Row As DataGridViewRow In MoveDialog.DataGridView1.Rows
+                    Dim Source = CStr(Row.Cells("Col_Path").Value)
+                    Dim Destination = TargetPath.TrimEnd("/"c) & "/" & CStr(Row.Cells("Col_NewNam").Value)
+                    If Move Then
+                        Await ydx.MoveFileFolder(Source, Destination, MoveDialog.CB_Overwrite.Checked)
+                        L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Move, String.Format("<{0}> Moved to <{1}>", Source, Destination), Nothing)
+                    Else
+                        Await ydx.CopyFileFolder(Source, Destination, MoveDialog.CB_Overwrite.Checked)
+                        L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Copy, String.Format("<{0}> Copied to <{1}>", Source, Destination), Nothing)
+                    End If
+                Next
+            Catch ex As YandexException
+                ThrowError(ex.Message)
+            End Try
+            ProgressIndicator1.Stop()
+            Dim Target = FlattenTree(TreeListView1).FirstOrDefault(Function(N) N._Path = TargetPath AndAlso N._FileOrFolder <> CustomsItemNode.TyPeEnum.File)
+            If Move Then
                 For Each Source In Nodes.Select(Function(N) DirectCast(N.ParentNode, CustomsItemNode)).Distinct().Where(Function(N) N IsNot Target).ToList()
                     RefreshAfterMove(Source)
                 Next
@@ -327,7 +347,172 @@ Partial Public Class MainForm
         MsgBox(String.Format("{0} {1}", Program.Name, Program.Version), MsgBoxStyle.Information, "About")
     End Sub
 
-    Private Async Sub UploadFromUrls()
+#Region "Transfers"
+    Private UploadCancel As New Threading.CancellationTokenSource
+    Private DownloadCancel As New Threading.CancellationTokenSource
+    Dim DWprog_ReportCls As New Progress(Of ReportStatus)(AddressOf ReportDWProgressChange)
+
+    ''' <summary>The folder itself, or the folder that holds a file.</summary>
+    Friend Shared Function FolderOf(Node As CustomsItemNode) As CustomsItemNode
+        Return DirectCast(If(Node._FileOrFolder = CustomsItemNode.TyPeEnum.File, Node.ParentNode, Node), CustomsItemNode)
+    End Function
+
+    ''' <summary>Uploads each local file into the folder TargetPath, showing progress in the upload panel; False when one fails or is cancelled.</summary>
+    Private Async Function UploadFiles(Files As IEnumerable(Of String), TargetPath As String) As Task(Of Boolean)
+        UploadCancel = New Threading.CancellationTokenSource
+        ProgressIndicator1.Start()
+        Try
+            For Each LocalFile In Files
+                Await ydx.UploadFile(LocalFile, TargetPath, UPprog_ReportCls, UploadCancel.Token)
+                L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Upload, String.Format("File <{0}> Uploaded to <{1}>", Path.GetFileName(LocalFile), TargetPath), Nothing)
+            Next
+            Return True
+        Catch ex As YandexException
+            ThrowError(ex.Message)
+        Catch ex As OperationCanceledException
+            L_status.Text = "Upload cancelled"
+        Finally
+            ProgressIndicator1.Stop()
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>Uploads the local files into Target and refreshes it.</summary>
+    Friend Async Function UploadInto(Files As IEnumerable(Of String), Target As CustomsItemNode) As Task(Of Boolean)
+        Dim Done = Await UploadFiles(Files, Target._Path)
+        If Done Then RefreshAfterUpload(Target)
+        Return Done
+    End Function
+
+    ''' <summary>Makes the local folder under TargetPath and uploads all it holds.</summary>
+    Private Async Function UploadFolder(LocalFolder As String, TargetPath As String) As Task(Of Boolean)
+        Dim Name = Path.GetFileName(LocalFolder.TrimEnd(Path.DirectorySeparatorChar))
+        Try
+            Await ydx.CreateNewFolder(TargetPath, Name)
+        Catch ex As YandexException
+            ThrowError(ex.Message)
+            Return False
+        End Try
+        Dim FolderPath = TargetPath.TrimEnd("/"c) & "/" & Name
+        If Not Await UploadFiles(Directory.GetFiles(LocalFolder), FolderPath) Then Return False
+        For Each SubFolder In Directory.GetDirectories(LocalFolder)
+            If Not Await UploadFolder(SubFolder, FolderPath) Then Return False
+        Next
+        Return True
+    End Function
+
+    Private Async Sub MB_UploadFile_Click(sender As Object, e As EventArgs) Handles MB_UploadFile.Click
+        Dim Target = FolderOf(DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode))
+        Using Dialog As New OpenFileDialog With {.Title = "Upload files", .Multiselect = True}
+            If Dialog.ShowDialog() = DialogResult.OK Then Await UploadInto(Dialog.FileNames, Target)
+        End Using
+    End Sub
+
+    ''' <summary>Uploads a local folder with all it holds, or packed into one .zip.</summary>
+    Private Async Sub MB_UploadFolder_Click(sender As Object, e As EventArgs) Handles MB_UploadFolder.Click, MB_UploadCompressedFile.Click
+        Dim Target = FolderOf(DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode))
+        Dim Dialog As New DeQma.FileFolderDialogs.VistaFolderBrowserDialog With {.Description = "Upload folder", .UseDescriptionForTitle = True}
+        If Dialog.ShowDialog() <> DialogResult.OK OrElse String.IsNullOrEmpty(Dialog.SelectedPath) Then Exit Sub
+        If sender Is MB_UploadFolder Then
+            If Await UploadFolder(Dialog.SelectedPath, Target._Path) Then RefreshAfterFolderUpload(Target)
+            Exit Sub
+        End If
+        Dim Zip = Path.Combine(Path.GetTempPath(), Path.GetFileName(Dialog.SelectedPath.TrimEnd(Path.DirectorySeparatorChar)) & ".zip")
+        File.Delete(Zip)
+        IO.Compression.ZipFile.CreateFromDirectory(Dialog.SelectedPath, Zip, IO.Compression.CompressionLevel.Optimal, True)
+        Await UploadInto({Zip}, Target)
+        File.Delete(Zip)
+    End Sub
+
+    Private Async Sub TreeListView1_DragDrop(sender As Object, e As DragEventArgs) Handles TreeListView1.DragDrop
+        If Not ReadOnlySettings.opt.UploadingFilesByDragDrop OrElse Not e.Data.GetDataPresent(DataFormats.FileDrop) Then Exit Sub
+        Dim Point = TreeListView1.PointToClient(New Point(e.X, e.Y))
+        Dim Node = TryCast(TreeListView1.GetItemAt(Point.X, Point.Y), CustomsItemNode)
+        If Node Is Nothing Then Exit Sub
+        Await UploadInto(DirectCast(e.Data.GetData(DataFormats.FileDrop), String()).Where(AddressOf File.Exists), FolderOf(Node))
+    End Sub
+
+    Private Sub B_cancelUpload_Click(sender As Object, e As EventArgs) Handles B_cancelUpload.Click
+        UploadCancel.Cancel()
+    End Sub
+
+    Private Sub B_cancelDownlod_Click(sender As Object, e As EventArgs) Handles B_cancelDownlod.Click
+        DownloadCancel.Cancel()
+    End Sub
+
+    ''' <summary>While the button is checked the basket shows; closing the basket unchecks it.</summary>
+    Private Sub B_UploadBasket_CheckedChanged(sender As Object, e As EventArgs) Handles B_UploadBasket.CheckedChanged
+        Dim Basket = Application.OpenForms.OfType(Of _UploadBasket)().FirstOrDefault()
+        If B_UploadBasket.Checked AndAlso Basket Is Nothing Then
+            Basket = New _UploadBasket
+            AddHandler Basket.FormClosed, Sub() B_UploadBasket.Checked = False
+            Basket.Show(Me)
+        ElseIf Not B_UploadBasket.Checked AndAlso Basket IsNot Nothing Then
+            Basket.Close()
+        End If
+    End Sub
+
+    ''' <summary>Downloads the selected file, or folder with all it holds, into a local folder.</summary>
+    Private Async Sub MB_Download_Click(sender As Object, e As EventArgs) Handles MB_Download.Click
+        Dim Node = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        Dim Dialog As New DeQma.FileFolderDialogs.VistaFolderBrowserDialog With {.Description = "Set saving directory", .UseDescriptionForTitle = True, .ShowNewFolderButton = True}
+        If Dialog.ShowDialog() <> DialogResult.OK OrElse String.IsNullOrEmpty(Dialog.SelectedPath) Then Exit Sub
+        DownloadCancel = New Threading.CancellationTokenSource
+        ProgressIndicator1.Start()
+        Try
+            Await DownloadItem(Node._Path, Dialog.SelectedPath)
+            L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Download, String.Format("{0} <{1}> Downloaded to <{2}>", Node._FileOrFolder, Node._Path, Dialog.SelectedPath), Nothing)
+            RefreshAfterDownload(FolderOf(Node))
+        Catch ex As YandexException
+            ThrowError(ex.Message)
+        Catch ex As OperationCanceledException
+            L_status.Text = "Download cancelled"
+        End Try
+        ProgressIndicator1.Stop()
+    End Sub
+
+    ''' <summary>A file into LocalFolder, or a folder as a subfolder of it with all it holds.</summary>
+    Private Async Function DownloadItem(ItemPath As String, LocalFolder As String) As Task
+        Dim Item = (Await ydx.GetFileFolderMetadata(ItemPath, False, Nothing)).Entries.items(0)
+        If Item.fileORfolder = fileORfolder.file Then
+            Await ydx.DownloadFile(Item.FileDirectUrl, LocalFolder, Item.Name, DWprog_ReportCls, DownloadCancel.Token)
+            Exit Function
+        End If
+        Dim Folder = Path.Combine(LocalFolder, Item.Name)
+        Directory.CreateDirectory(Folder)
+        For Each Child In (Await ydx.ListAllFilesAndFolders(ItemPath, utilitiez.Fields.items, 0, 0, False, Nothing, utilitiez.Sort._name)).Entries.items
+            Await DownloadItem(Child.Path, Folder)
+        Next
+    End Function
+
+    Private Sub ReportDWProgressChange(Report As ReportStatus)
+        ISProgressPar_Download.Value = Report.ProgressPercentage
+        lbl_DownloadStatus.Text = If(Report.TextStatus, String.Format("{0}/{1}", ConvSize(Report.BytesTransferred), ConvSize(Report.TotalBytes)))
+    End Sub
+
+    Private Sub B_ShowAsyncTasksStatus_Click(sender As Object, e As EventArgs) Handles B_ShowAsyncTasksStatus.Click
+        Using StatusDialog As New _RemoteUploadStatus
+            StatusDialog.ShowDialog()
+        End Using
+    End Sub
+
+    ''' <summary>Hands the selected file's direct link to the service the item names.</summary>
+    Private Async Sub SendToCloud_Click(sender As Object, e As EventArgs) Handles MB_Dropbox.Click, MB_PCloud.Click, MB_Fembed.Click, B_SendToDailymotion.Click
+        Dim Node = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
+        Dim Service = If(sender Is MB_Dropbox, ExportToCloud.Services.Dropbox, If(sender Is MB_PCloud, ExportToCloud.Services.pCloud, If(sender Is MB_Fembed, ExportToCloud.Services.Fembed, ExportToCloud.Services.Dailymotion)))
+        ProgressIndicator1.Start()
+        Try
+            Dim Metadata = Await ydx.GetFileFolderMetadata(Node._Path, False, Nothing)
+            Await ExpClnt.SendUrl(Service, Metadata.RootFileDirectUrl, Node._Name)
+            L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.SendURL, String.Format("File <{0}> Sent to {1}", Node._Name, Service), Nothing)
+        Catch ex As Exception When TypeOf ex Is YandexException OrElse TypeOf ex Is Net.WebException
+            ThrowError(ex.Message)
+        End Try
+        ProgressIndicator1.Stop()
+    End Sub
+#End Region
+
+    Private Async Sub UploadFromUrls() Handles MB_UploadUrl.Click
         Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
         ' Uploads go into the selected folder, or into the folder that holds the selected
         ' file.
@@ -398,7 +583,7 @@ Partial Public Class MainForm
         ProgressIndicator1.Stop()
     End Sub
 
-    Private Async Sub SendToDownloadManager()
+    Private Async Sub SendToDownloadManager() Handles B_SendToIDM.Click
         Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
         Dim IdmTransmitter As New IDManLib.CIDMLinkTransmitterClass()
         Dim Metadata As JSONFilesandFolders = Await ydx.GetFileFolderMetadata(SelectedNode._Path, True, "S")

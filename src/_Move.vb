@@ -110,6 +110,8 @@ Partial Public Class _Move
     Private Async Sub VistaTreeView1_MouseUp(sender As Object, e As MouseEventArgs) Handles VistaTreeView1.MouseUp
         If VistaTreeView1.SelectedNode.IsSelected Then
             Dim selnode As VistaNode = CType(VistaTreeView1.SelectedNode, VistaNode)
+            ' The folder opened last is the one picked: the caller reads _RootPath after OK.
+            _RootPath = selnode.Tag.ToString
             ProgressIndicator1.Start()
             ' Cleared first so a repeated click reloads the children rather than appending
             ' duplicates.
@@ -126,34 +128,6 @@ Partial Public Class _Move
                 selnode.Expand()
             End If
         End If
-    End Sub
-
-
-    ''' <summary>
-    ''' Copies, or with the toggle on moves, each listed item into the folder chosen in the tree under its
-    ''' new name; the dialog closes with OK once all are done, and _RootPath is that folder.
-    ''' </summary>
-    Private Async Sub B_Start_Click(sender As Object, e As EventArgs) Handles B_Start.Click
-        If VistaTreeView1.SelectedNode Is Nothing Then Exit Sub
-        _RootPath = VistaTreeView1.SelectedNode.Tag.ToString
-        ProgressIndicator1.Start()
-        Try
-            For Each Row As DataGridViewRow In DataGridView1.Rows
-                Dim Source = CStr(Row.Cells("Col_Path").Value)
-                Dim Destination = _RootPath.TrimEnd("/"c) & "/" & CStr(Row.Cells("Col_NewNam").Value)
-                If Togle_CopyMove.Checked Then
-                    Await MainForm.ydx.MoveFileFolder(Source, Destination, CB_Overwrite.Checked)
-                    FuncCore.Logging(LoggingTable.LoggingEnum.Move, String.Format("<{0}> Moved to <{1}>", Source, Destination), Nothing)
-                Else
-                    Await MainForm.ydx.CopyFileFolder(Source, Destination, CB_Overwrite.Checked)
-                    FuncCore.Logging(LoggingTable.LoggingEnum.Copy, String.Format("<{0}> Copied to <{1}>", Source, Destination), Nothing)
-                End If
-            Next
-            DialogResult = DialogResult.OK
-        Catch ex As YandexException
-            MainForm.ThrowError(ex.Message)
-        End Try
-        ProgressIndicator1.Stop()
     End Sub
 
 End Class

@@ -156,6 +156,8 @@ Namespace YandexDiskSDK
         Function RenameFileFolder(Path As String, NewName As String) As Task(Of Boolean)
         Function CopyFileFolder(Path As String, Destination As String, Overwrite As Boolean) As Task(Of Boolean)
         Function MoveFileFolder(Path As String, Destination As String, Overwrite As Boolean) As Task(Of Boolean)
+        Function UploadFile(LocalFile As String, Path As String, Progress As IProgress(Of ReportStatus), Token As Threading.CancellationToken) As Task(Of Boolean)
+        Function DownloadFile(Url As String, OutputFolder As String, FileName As String, Progress As IProgress(Of ReportStatus), Token As Threading.CancellationToken) As Task(Of Boolean)
         Function Publish(Path As String, Share As Boolean) As Task(Of Boolean)
         Function UploadRemoteFile(Url As String, Path As String, FileName As String, DisableRedirects As Boolean) As Task(Of JSON.JSONLink)
         Function CopyingMovingDeletingUrluploadingOperationStatus(JobID As String) As Task(Of JSON.JSONOperationStatus)
@@ -382,6 +384,61 @@ Namespace YandexDiskSDK
 
         Public Function MoveFileFolder(Path As String, Destination As String, Overwrite As Boolean) As Task(Of Boolean) Implements IClient.MoveFileFolder
             Return Transfer(Path, Destination, Overwrite, True)
+        End Function
+
+        ''' <summary>Copies Source to Target in blocks, reporting each block and stopping when Token is cancelled.</summary>
+        Protected Shared Sub CopyStream(Source As Stream, Target As Stream, Total As Long, Progress As IProgress(Of ReportStatus), Token As Threading.CancellationToken)
+            Dim buffer(65535) As Byte, done = 0L
+            Dim read = Source.Read(buffer, 0, buffer.Length)
+            While read > 0
+                Token.ThrowIfCancellationRequested()
+                Target.Write(buffer, 0, read)
+                done += read
+                Progress?.Report(New ReportStatus With {.BytesTransferred = done, .TotalBytes = Total, .ProgressPercentage = If(Total > 0, done * 100.0 / Total, 100)})
+                read = Source.Read(buffer, 0, buffer.Length)
+            End While
+        End Sub
+
+        ''' <summary>
+        ''' Uploads the local file into the folder Path under its own name; the item shows only once
+        ''' all of it has arrived, so a cancelled upload leaves nothing.
+        ''' </summary>
+        Public Function UploadFile(LocalFile As String, Path As String, Progress As IProgress(Of ReportStatus), Token As Threading.CancellationToken) As Task(Of Boolean) Implements IClient.UploadFile
+            Return Task.Run(Function()
+                                Dim folder = TryCast(Existing(Path), DirectoryInfo)
+                                If folder Is Nothing Then Throw New YandexException("DiskNotFoundError: Resource not found.")
+                                Dim target = IO.Path.Combine(folder.FullName, IO.Path.GetFileName(LocalFile))
+                                Dim incoming = IO.Path.Combine(Account().FullName, "upload-" & Guid.NewGuid().ToString("N"))
+                                Try
+                                    Using source = File.OpenRead(LocalFile), sink = File.Create(incoming)
+                                        CopyStream(source, sink, source.Length, Progress, Token)
+                                    End Using
+                                    If File.Exists(target) Then File.Delete(target)
+                                    File.Move(incoming, target)
+                                Finally
+                                    File.Delete(incoming)
+                                End Try
+                                Return True
+                            End Function)
+        End Function
+
+        ''' <summary>Downloads the file at Url (a direct link) into OutputFolder as FileName; a cancelled download leaves nothing.</summary>
+        Public Function DownloadFile(Url As String, OutputFolder As String, FileName As String, Progress As IProgress(Of ReportStatus), Token As Threading.CancellationToken) As Task(Of Boolean) Implements IClient.DownloadFile
+            Return Task.Run(Function()
+                                Dim target = IO.Path.Combine(OutputFolder, FileName)
+                                Try
+                                    Dim request = Net.WebRequest.Create(Url)
+                                    Using response = request.GetResponse(), source = response.GetResponseStream(), sink = File.Create(target)
+                                        CopyStream(source, sink, response.ContentLength, Progress, Token)
+                                    End Using
+                                Catch ex As OperationCanceledException
+                                    File.Delete(target)
+                                    Throw
+                                Catch ex As Net.WebException
+                                    Throw New YandexException("DownloadError: " & ex.Message)
+                                End Try
+                                Return True
+                            End Function)
         End Function
 
         ''' <summary>Shares the item with a new public key, or takes its key away.</summary>

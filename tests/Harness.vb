@@ -34,7 +34,9 @@ Public Module Harness
             File.WriteAllText(Path.Combine(disk, "Many", String.Format("f{0:00}.txt", i)), New String("x"c, i))
         Next
         Environment.SetEnvironmentVariable("YANDEX_DISK_ROOT", DiskRoot)
-        File.Delete(Path.Combine(SettingsFolder(), "Log.db"))
+        For Each Db In {"Log.db", "Log-log.db", "AsyncTasks.db", "AsyncTasks-log.db"}
+            File.Delete(Path.Combine(SettingsFolder(), Db))
+        Next
     End Sub
 
     Public Function SettingsFolder() As String
@@ -151,6 +153,23 @@ Public Module Harness
                             All.OfType(Of Button).First(Function(B) B.Text = "Save" OrElse B.Text = "Open").PerformClick()
                         End Sub, Title)
     End Sub
+
+    ''' <summary>Answers the next folder picker with Folder, as choosing it in its tree and OK do.</summary>
+    Public Sub AnswerFolderDialog(Folder As String)
+        Answer(Of Form)(Sub(D)
+                            Dim Dialog = DirectCast(D.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(D), FolderBrowserDialog)
+                            Dialog.SelectedPath = Folder
+                            D.DialogResult = DialogResult.OK
+                        End Sub, "Browse For Folder")
+    End Sub
+
+    ''' <summary>A new empty temporary folder.</summary>
+    Public Function LocalFolder(Name As String) As String
+        Dim Folder = Path.Combine(Path.GetTempPath(), "ydc-tests-local", Name)
+        If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+        Directory.CreateDirectory(Folder)
+        Return Folder
+    End Function
 
     Public Function Descendants(Parent As Control) As List(Of Control)
         Dim All As New List(Of Control)

@@ -99,6 +99,7 @@ Public Class ItemTests
         Answer(Of _Move)(Sub(D)
                              WaitUntil(Function() D.VistaTreeView1.Nodes.Count > 0 AndAlso D.VistaTreeView1.Nodes(0).Nodes.Count > 0)
                              D.VistaTreeView1.SelectedNode = D.VistaTreeView1.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(N) N.Text = Target)
+                             Raise(D.VistaTreeView1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                              For i = 0 To NewNames.Length - 1
                                  D.DataGridView1.Rows(i).Cells("Col_NewNam").Value = NewNames(i)
                              Next
@@ -121,6 +122,7 @@ Public Class ItemTests
 
         NodeNamed(Form, "readme.txt").Checked = True
         NodeNamed(Form, "photo.png").Checked = True
+
         AnswerMove("Docs", False)
         Form.MoveAllCheckedItems.PerformClick()
         Idle(Form)
@@ -136,17 +138,9 @@ Public Class ItemTests
         File.WriteAllText(Disk("Docs", "readme.txt"), "other")
         Pick(NodeNamed(Form, "readme.txt"))
         Dim Seen = Messages()
-        Dim Closed = False
-        Answer(Of _Move)(Sub(D)
-                             WaitUntil(Function() D.VistaTreeView1.Nodes.Count > 0 AndAlso D.VistaTreeView1.Nodes(0).Nodes.Count > 0)
-                             D.VistaTreeView1.SelectedNode = D.VistaTreeView1.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(N) N.Text = "Docs")
-                             D.B_Start.PerformClick()
-                             WaitUntil(Function() Seen.Count > 0)
-                             D.Close()
-                             Closed = True
-                         End Sub)
+        AnswerMove("Docs", False)
         Form.MB_Copy.PerformClick()
-        WaitUntil(Function() Closed)
+        WaitUntil(Function() Seen.Count > 0)
         Assert.Contains("already exists", Seen(0))
         Assert.Equal("other", File.ReadAllText(Disk("Docs", "readme.txt")))
     End Sub

@@ -1,5 +1,0 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Partial Class _RemoteUploadStatus
-    Inherits System.Windows.Forms.Form
-
-End Class
