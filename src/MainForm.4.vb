@@ -542,7 +542,7 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    Private Async Sub ShareSelectedItem()
+    Private Async Sub ShareSelectedItem() Handles MB_SharePublic.Click
         Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
         Using UrlsDialog As New _AddUrls()
             With UrlsDialog
@@ -568,7 +568,7 @@ Partial Public Class MainForm
         Await RefreshAfterTaskFire2(tSK.RENAME, New List(Of CustomsItemNode) From {ParentNode}, Nothing)
     End Sub
 
-    Private Async Sub UnShareSelectedItem()
+    Private Async Sub UnShareSelectedItem() Handles MB_UnShare.Click
         Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
         ProgressIndicator1.Start()
         Try
@@ -581,6 +581,24 @@ Partial Public Class MainForm
             ThrowError(ex.Message)
         End Try
         ProgressIndicator1.Stop()
+    End Sub
+
+    Private Sub MB_GetAccountSharedLinks_Click(sender As Object, e As EventArgs) Handles MB_GetAccountSharedLinks.Click
+        Using LinksDialog As New _GetAccountSharedLinks
+            LinksDialog.ShowDialog()
+        End Using
+    End Sub
+
+    Private Sub MB_SharedFolderExplorer_Click(sender As Object, e As EventArgs) Handles MB_SharedFolderExplorer.Click
+        Using Explorer As New _SharedFolderExplorer
+            Explorer.ShowDialog()
+        End Using
+    End Sub
+
+    Private Sub RecentlyUploadedFilesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RecentlyUploadedFilesToolStripMenuItem.Click
+        Using LatestDialog As New _LatestUploadedFiles
+            LatestDialog.ShowDialog()
+        End Using
     End Sub
 
     Private Async Sub SendToDownloadManager() Handles B_SendToIDM.Click

@@ -29,7 +29,7 @@ Partial Public Class _AddUrls
 
             Dim Lines As New List(Of String)
             For Each Line In T_UrlsLines.Lines
-                If Line.Contains("*") Then
+                If Line.Trim() <> String.Empty Then
                     Dim Finamee As String = LineFilename(Line)
                     ' Cutting the star and file name out of the line leaves the bare link sent for
                     ' shortening.
@@ -40,9 +40,9 @@ Partial Public Class _AddUrls
                     Dim GetShortent As String = Await POST_Create_ShortLink(Lin)
 
                     If LineHaveFileName(Line) Then
-                        Line = $"*{GetShortent}*{Finamee}"
+                        Line = $"{GetShortent}*{Finamee}"
                     Else
-                        Line = $"*{GetShortent}"
+                        Line = $"{GetShortent}"
                     End If
 
                     Lines.Add(Line)
@@ -74,7 +74,8 @@ Partial Public Class _AddUrls
 
         BitlyApiKey = "YOUR_BITLY_ACCESS_TOKEN"
 
-        Dim URL2 = $"https://api-ssl.bitly.com/v3/shorten?access_token={BitlyApiKey}&longUrl={Link}&format=txt"
+        ' SHORTENER_URL names the shortening service's address; the default is the public one.
+        Dim URL2 = $"{If(Environment.GetEnvironmentVariable("SHORTENER_URL"), "https://api-ssl.bitly.com")}/v3/shorten?access_token={BitlyApiKey}&longUrl={Link}&format=txt"
         Dim S As String
         Dim LinkR As String
         Dim POSTRUL As String = ""
@@ -84,7 +85,7 @@ Partial Public Class _AddUrls
 
         LINKCOLLECT.Clear()
 
-        Dim req = CType(HttpWebRequest.Create(POSTRUL), HttpWebRequest)
+        Dim req = CType(HttpWebRequest.Create(URL2), HttpWebRequest)
 
         req.Method = "PoST"
         req.ContentType = "application/x-www-form-urlencoded"

@@ -20,7 +20,7 @@ Public Class _GetAccountSharedLinks
         ProgressIndicator1.Start()
         ProgressIndicator1.Top = L_status.Top - 6
         Dim Arr_ As List(Of Diskinfos) = Nothing
-        Using client As HttpClient = _YandexDisk.GetClient
+        Dim client = MainForm.ydx
             Dim result = Await client.ListAllResources()
             If result IsNot Nothing Then
                 ' Only items with a non-empty public URL count as shared. A Nothing result leaves
@@ -29,7 +29,6 @@ Public Class _GetAccountSharedLinks
                         Select item Where Not String.IsNullOrEmpty(item.publicurl)).ToList()
             End If
 
-        End Using
         If Arr_ IsNot Nothing Then
             For Each Rsl In Arr_
                 ' Adds one row and fills it at index RowCount - 1. This relies on

@@ -9,7 +9,7 @@ Public Class _LatestUploadedFiles
     Private Async Sub T_limit_BTNButtonClicked(sender As Object, e As EventArgs) Handles T_limit.BTNButtonClicked
         ' CInt throws on empty or non-numeric text.
         Dim limit = CInt(T_limit.Text)
-        Dim r = Await YClient.LatestUploadedFilesAsync(limit, New Progress(Of ReportStatus)(Sub(ReportClass) ProgressBar1.Value = CInt(ReportClass.ProgressPercentage)))
+        Dim r = Await MainForm.ydx.LatestUploadedFilesAsync(limit, New Progress(Of ReportStatus)(Sub(ReportClass) ProgressBar1.Value = CInt(ReportClass.ProgressPercentage)))
 
         ' The bar showed the download and restarts at 0 to track filling the grid.
         ProgressBar1.Value = 0
@@ -58,6 +58,16 @@ Public Class _LatestUploadedFiles
 
     End Function
 
+
+    ''' <summary>The extension of a file name, with its dot.</summary>
+    Private Shared Function GetExt(Name As String) As String
+        Return Path.GetExtension(Name)
+    End Function
+
+    ''' <summary>The path as the user reads it, without the service's "disk:" prefix.</summary>
+    Private Shared Function FilterPath(ItemPath As String) As String
+        Return ItemPath.Replace("disk:", String.Empty)
+    End Function
 
     Public Function ImageToByteArray(ByVal imageIn As System.Drawing.Image) As Byte()
         Using ms = New MemoryStream()

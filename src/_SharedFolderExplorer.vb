@@ -1,57 +1,40 @@
+Imports DeQma.FileFolderDialogs
 Imports YandexDiskSDK
 
 Partial Public Class _SharedFolderExplorer
     Private Property FolderName As String
+    ''' <summary>The folder inside the link that the box's button lists; "/" is its top.</summary>
+    Private Property _Path As String = "/"
+    ''' <summary>With it set, the folders in the link are listed too, their rows after the top ones.</summary>
+    Private Property _selectedfolders As Boolean
+    ''' <summary>Lists the public link in the box: its owner, name, counts and rows.</summary>
     Private Async Sub T_sharedfolderurl_BTNButtonClicked(sender As Object, e As EventArgs) Handles T_sharedfolderurl.BTNButtonClicked
-        'Check If Folder Is Public
-        Dim Is_public_Value As String = Await YaD_C.Check_isFolderPubLic(T_sharedfolderurl.TextboxText)
-        ' Only the exact text "Lets Go" continues. Any other text is shown as an error, and
-        ' Nothing ends without a message.
-        If Is_public_Value = "Lets Go" Then
-            'Start the function that finds the Public Folder Name from Url
-            Dim RES As String = Await YaD_C.Get_PublicFolderName(T_sharedfolderurl.TextboxText)
-            ' When no name comes back, FolderName keeps whatever value it had from an earlier
-            ' link.
-            If Not String.IsNullOrEmpty(RES) Then
-                Me.FolderName = YaD_C.RmEnd(RES, ".")
-                'If Folder Name is Not Null or Empty Continue
-            End If
-            'Get Folder Items
-            Dim uris As String = T_sharedfolderurl.TextboxText
-            ' The resource and its listing are fetched separately. The owner and name labels come
-            ' from the resource, and the counts come from the listing.
-            Dim item As JSON.JSON_Item = Await YaD_Client.YDisk_GetPUBLIC_RESOURCE_(T_sharedfolderurl.TextboxText)
-            Dim TreeArrayList As JSON.JSON_TreeArray(Of JSON.JSON_Item)
-            TreeArrayList = Await YaD_Client.YDisk_GetLIST_PUBLIC_RESOURCE(T_sharedfolderurl.TextboxText)
-            L_OwnerName.Text = item.PUBLIC_USER
-            L_PublicFolderName.Text = item.PublicKey2
+        DataGridView1.Rows.Clear()
+        ProgressIndicator1.Start()
+        Try
 
-            ' Counts cover only the top-level listing, not nested folders. Items of kind oth are
-            ' in neither count.
-            Dim DirNo As Integer = TreeArrayList.Count(Function(c As JSON.JSON_Item) c.fileORfolder = YandexDiskSDK.JSON.fileORfolder.dir)
-            L_FoldersCount.Text = DirNo.ToString
-            Dim FileNo As Integer = TreeArrayList.Count(Function(c As JSON.JSON_Item) c.fileORfolder = YandexDiskSDK.JSON.fileORfolder.file)
-            L_FilesCount.Text = FileNo.ToString
-            ' The grid is cleared only after both requests finish, so the previous link's rows
-            ' stay visible while loading.
-            Me.DataGridView1.Rows.Clear()
-            'Create The Root Node
-            Dim RootNode As DataGridViewRowEX = DataGridViewRowEX.CreateRootNode(item)
-            'Set Root Node Cell Values
-            Call RootNode.SetNodeCellValues()
-            Call RootNode.SetNodeImages()
-            'Add RootNode 
-            Me.DataGridView1.Rows.Add(RootNode)
-            'Get Folders
-            Await Get_Folders(RootNode, True)
-        Else
-            If Is_public_Value IsNot Nothing Then
-                MsgBox(Is_public_Value, MsgBoxStyle.Critical)
-            End If
-        End If
+            Dim a = Await MainForm.ydx.ListPublicLink(T_sharedfolderurl.Text, _Path, 1, 300, 0, True, "S")
+            Dim publicFolder As YandexDiskSDK.JSON.JSONFilesandFolders = a
+            L_PublicFolderName.Text = publicFolder.RootName
+            L_OwnerName.Text = publicFolder.owner.display_name
+            L_FoldersCount.Text = publicFolder.FoldersCount
+            L_FilesCount.Text = publicFolder.FilesCount
+            For Each fff In publicFolder.Entries.items
+                Dim r As DataGridViewRowEX = MaKeSingleRow(fff)
+                DataGridView1.Rows.Add(r)
+                ' Each row's folder listing is awaited before the next row is added, so rows load
+                ' one at a time.
+                If _selectedfolders Then Await Get_Folders(r, True)
+            Next
 
+        Catch ex As YandexDiskSDK.YandexException
+            MainForm.ThrowError(ex.Message)
 
+        End Try
+        ' Also runs after a YandexException has been reported.
+        ProgressIndicator1.Stop()
     End Sub
+
     ''' <summary>
     ''' Recursively Gets Folder Data in a DataGridViewRowEX 
     ''' </summary>
@@ -59,16 +42,14 @@ Partial Public Class _SharedFolderExplorer
     ''' <param name="_LOop"></param>
     ''' <returns></returns>
     Friend Async Function Get_Folders(RootNode As DataGridViewRowEX, _LOop As Boolean) As Task
-        ' The row path, with the "disk:/Video" prefix removed by RmBegin, picks which folder of
-        ' the shared link is listed.
-        Dim TreeArrayList As JSON.JSON_TreeArray(Of JSON.JSON_Item) = Await YaD_Client.YDisk_GetLIST_PUBLIC_RESOURCE(T_sharedfolderurl.TextboxText, CSharp.RmBegin(RootNode._Path, ("disk:/Video")))
+        ' The row path, relative to the shared folder, picks which folder of the link is listed.
+        Dim TreeArrayList As JSON.JSON_TreeArray(Of JSON.JSON_Item) = (Await MainForm.ydx.ListPublicLink(T_sharedfolderurl.TextboxText, RootNode._Path, YandexDiskSDK.utilitiez.Sort._name, 0, 0, True, "S")).Entries
         ' A Nothing listing adds no rows, but the grid is still refreshed and its selection
         ' cleared.
         If Not TreeArrayList Is Nothing Then
             For Each itm As JSON.JSON_Item In TreeArrayList.Where(Function(c) c.fileORfolder <> YandexDiskSDK.JSON.fileORfolder.oth)
+                ' The row's constructor sets its cell values and images.
                 Dim ItemNode As DataGridViewRowEX = Me.MaKeSingleRow(itm)
-                Call ItemNode.SetNodeCellValues()
-                Call ItemNode.SetNodeImages()
                 Me.DataGridView1.Rows.Add(ItemNode)
                 ' With _LOop True, every dir item is listed in turn. Its rows go to the end of the
                 ' grid, not directly under their parent row.
@@ -93,67 +74,6 @@ Partial Public Class _SharedFolderExplorer
         Dim SingleNode As New DataGridViewRowEX(itm.Name, itm.fileORfolder.ToString(), ISisFunctions.Bytes_To_KbMbGb.SetBytes(CDbl(itm.Size)), itm.Path, itm.FileDirectUrl)
         Return SingleNode
     End Function
-    Private Async Sub DataGridView1_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentDoubleClick
-        Try
-            If Not DataGridView1.CurrentRow Is Nothing Then
-                If Not e.RowIndex = -1 Then
-                    Dim R0W As DataGridViewRowEX = DirectCast(Me.DataGridView1.Rows(e.RowIndex), DataGridViewRowEX)
-                    If Not R0W.IsNewRow Then
-                        'If The currently active column of the current row of the DataGridView1 equal the Download_FolderImage Column Start download Task
-                        If DataGridView1.CurrentCell.OwningColumn Is Me.Col_Start Then
-                            ' "Not Exists" only opens the output options and does not start the
-                            ' download, so Start must be clicked again.
-                            Dim outPutDir_Status As String = Await YaD_C.Check_OutPutDir(B_OutputPath.Text)
-                            If outPutDir_Status = "Not Exists" Then
-                                YaD_C.Set_OutputOptions(B_OutputPath.Text)
-                            ElseIf outPutDir_Status = "Lets Go" Then
-                                Await Me.StartUpload(R0W, B_OutputPath.Text)
-                            Else
-                                MsgBox(outPutDir_Status, MsgBoxStyle.Critical)
-                                Exit Sub
-                            End If
-                        ElseIf DataGridView1.CurrentCell.OwningColumn Is Me.Col_Cancel Then
-                            ' Cancelling only sets Row_Cancel on the row; nothing here stops a
-                            ' transfer directly.
-                            R0W.Row_Cancel = True
-                        End If
-                    End If
-                End If
-            End If
-        Catch ex As Exception
-        End Try
-    End Sub
-
-    Private Async Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
-        Try
-            If Not DataGridView1.CurrentRow Is Nothing Then
-                If Not e.RowIndex = -1 Then
-                    Dim R0W As DataGridViewRowEX = DirectCast(Me.DataGridView1.Rows(e.RowIndex), DataGridViewRowEX)
-                    If Not R0W.IsNewRow Then
-                        'If The currently active column of the current row of the DataGridView1 equal the Download_FolderImage Column Start download Task
-                        If DataGridView1.CurrentCell.OwningColumn Is Me.Col_Start Then
-                            ' "Not Exists" only opens the output options and does not start the
-                            ' download, so Start must be clicked again.
-                            Dim outPutDir_Status As String = Await YaD_C.Check_OutPutDir(B_OutputPath.Text)
-                            If outPutDir_Status = "Not Exists" Then
-                                YaD_C.Set_OutputOptions(B_OutputPath.Text)
-                            ElseIf outPutDir_Status = "Lets Go" Then
-                                Await Me.StartUpload(R0W, B_OutputPath.Text)
-                            Else
-                                MsgBox(outPutDir_Status, MsgBoxStyle.Critical)
-                                Exit Sub
-                            End If
-                        ElseIf DataGridView1.CurrentCell.OwningColumn Is Me.Col_Cancel Then
-                            ' Cancelling only sets Row_Cancel on the row; nothing here stops a
-                            ' transfer directly.
-                            R0W.Row_Cancel = True
-                        End If
-                    End If
-                End If
-            End If
-        Catch ex As Exception
-        End Try
-    End Sub
     Public Async Function StartUpload(R0W As DataGridViewRowEX, outPutDir As String) As Task
         Dim _ReportStatus As New Progress(Of YandexDiskSDK.ReportStatus)(
       Sub(ReportClass)
@@ -163,17 +83,16 @@ Partial Public Class _SharedFolderExplorer
           ' With no TextStatus, the status shows the transferred and total sizes joined by "/".
           R0W.Cells("Col_Status").Value = If(ReportClass.TextStatus Is Nothing, String.Format("{0}/{1}", ISisFunctions.Bytes_To_KbMbGb.SetBytes(ReportClass.BytesTransferred), ISisFunctions.Bytes_To_KbMbGb.SetBytes(ReportClass.TotalBytes)), ReportClass.TextStatus)
       End Sub)
-        ' Only rows whose Tag is file download; folder and root rows do nothing here.
-        If R0W.Tag = JSON.fileORfolder.file Then
+        ' Only file rows download; folder and root rows do nothing here.
+        If R0W._Type = "file" Then
             '=====================================================================================
-            Dim result = Await YaD_Client.Download_File(Of System.IO.FileStream)(
-            R0W.Tag1,
-            outPutDir,
-            R0W.Cells("Col_Name").Value.ToString,
-            ".M",
-            R0W.token,
-            _ReportStatus
-            )
+            Try
+                Await MainForm.ydx.DownloadFile(R0W._DownloadUrl, outPutDir, R0W.Cells("Col_Name").Value.ToString, _ReportStatus, R0W._Token)
+            Catch ex As OperationCanceledException
+                R0W.Cells("Col_Status").Value = "Cancelled"
+            Catch ex As YandexDiskSDK.YandexException
+                R0W.Cells("Col_Status").Value = ex.Message
+            End Try
             '=====================================================================================
         End If
     End Function
@@ -198,21 +117,6 @@ Partial Public Class _SharedFolderExplorer
             Me.MbContextMenuStrip1.Show(Me.DataGridView1, Pt)
         End If
     End Sub
-    Private Async Sub MB_Open_Click(sender As Object, e As EventArgs) Handles MB_Open.Click
-        ' Depends on CurrentCell being set by the right-click handler.
-        Dim CurrentRow As DataGridViewRowEX = CType(Me.DataGridView1.Rows(Me.DataGridView1.CurrentCell.RowIndex), DataGridViewRowEX)
-        If CurrentRow._FileOrFolder = JSON.fileORfolder.dir OrElse CurrentRow._FileOrFolder = JSON.fileORfolder.Root Then
-            ' Rows are appended each time the folder is opened; none are removed first.
-            Await Me.Get_Folders(CurrentRow, True)
-        ElseIf CurrentRow._FileOrFolder = JSON.fileORfolder.file Then
-            Stop
-        End If
-    End Sub
-
-    Private Async Sub MB_Download_Click(sender As Object, e As EventArgs) Handles MB_Download.Click
-        Dim CurrentRow As DataGridViewRowEX = CType(Me.DataGridView1.Rows(Me.DataGridView1.CurrentCell.RowIndex), DataGridViewRowEX)
-    End Sub
-
     Private Sub Button_close_Click(sender As Object, e As EventArgs) Handles Button_close.Click
         Me.Close()
     End Sub
@@ -249,4 +153,69 @@ Partial Public Class _SharedFolderExplorer
     Private Sub DataGridView1_CellMouseLeave(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellMouseLeave
         Me.DataGridView1.Cursor = Cursors.Default
     End Sub
+    Private Async Sub DataGridView1_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseClick
+        ' Header clicks give a row index of -1.
+        If e.RowIndex < 0 Then Exit Sub
+        Dim row As DataGridViewRowEX = DataGridView1.Rows(e.RowIndex)
+        Select Case e.ColumnIndex
+            Case DataGridView1.Columns("Col_Start").Index
+                ' Folders and the Home row cannot be downloaded from the start column; only other
+                ' entries reach the download.
+                If row._Type = "dir" Or row._Type = "Root" Then Exit Sub
+                Dim FBD As New VistaFolderBrowserDialog With {.Description = "Set saving directory",
+                                                   .UseDescriptionForTitle = True, .ShowNewFolderButton = True}
+                ' The folder dialog appears only while no output path is set; once picked, that
+                ' path is reused for every later download.
+                If String.IsNullOrEmpty(B_OutputPath.Text) Then
+                    If FBD.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        If String.IsNullOrEmpty(FBD.SelectedPath) Then Exit Sub
+                        B_OutputPath.Text = FBD.SelectedPath
+                    Else : Exit Sub
+                    End If
+                End If
+                Await StartUpload(row, B_OutputPath.Text)
+            Case DataGridView1.Columns("Col_Cancel").Index
+                ' Cancels through this row's own cts, so other rows keep downloading.
+                row.cts.Cancel()
+        End Select
+    End Sub
+
+    Private Async Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim r As DataGridViewRowEX = DataGridView1.Rows(e.RowIndex)
+        If r._Type = "dir" Or r._Type = "Root" Then
+            ' The clicked row is held in r before the grid is cleared, so the folder loaded below
+            ' is the one that was chosen; the grid then restarts with a Home row.
+            DataGridView1.Rows.Clear()
+            Dim n As New DataGridViewRowEX("Home", "Root", "", "/", String.Empty)
+            DataGridView1.Rows.Add(n)
+            Await Get_Folders(r, False)
+        End If
+    End Sub
+
+    Private Async Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles MB_Download.Click
+        Dim r As DataGridViewRowEX = DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex)
+        Dim FBD As New VistaFolderBrowserDialog With {.Description = "Set saving directory",
+                                                       .UseDescriptionForTitle = True, .ShowNewFolderButton = True}
+        ' Same rule as the grid's start column: ask only when no output path is set.
+        If String.IsNullOrEmpty(B_OutputPath.Text) Then
+            If FBD.ShowDialog = Windows.Forms.DialogResult.OK Then
+                If String.IsNullOrEmpty(FBD.SelectedPath) Then Exit Sub
+                B_OutputPath.Text = FBD.SelectedPath
+            Else : Exit Sub
+            End If
+        End If
+        Await StartUpload(r, B_OutputPath.Text)
+    End Sub
+
+    Private Async Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles MB_Open.Click
+        Dim r As DataGridViewRowEX = DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex)
+        If r._Type = "dir" Or r._Type = "Root" Then
+            DataGridView1.Rows.Clear()
+            Dim n As New DataGridViewRowEX("Home", "Root", "", "/", String.Empty)
+            DataGridView1.Rows.Add(n)
+            Await Get_Folders(r, False)
+        End If
+    End Sub
+
 End Class

@@ -68,6 +68,24 @@ Namespace YandexDiskSDK
         End Enum
     End Namespace
 
+    ''' <summary>One item of the account as a flat listing gives it.</summary>
+    Public Class Diskinfos
+        Public Property name As String
+        Public Property type As String
+        Public Property path As String
+        Public Property publicurl As String
+    End Class
+
+    Public Enum Mime_Type
+        FOLDER
+        FILE
+    End Enum
+
+    Public Class MimeInfo
+        Public Property Description As String
+        Public Property Base64Image As String
+    End Class
+
     Namespace JSON
         Public Enum fileORfolder
             dir
@@ -93,13 +111,34 @@ Namespace YandexDiskSDK
                     Return public_key IsNot Nothing
                 End Get
             End Property
+            ''' <summary>The kind as the service names it: dir or file.</summary>
+            Public ReadOnly Property [type] As String
+                Get
+                    Return fileORfolder.ToString()
+                End Get
+            End Property
+            ''' <summary>The size as text, such as 1.5 KB.</summary>
+            Public ReadOnly Property sizeB As String
+                Get
+                    Return ISisFunctions.Bytes_To_KbMbGb.SetBytes(Size)
+                End Get
+            End Property
             Public Overrides Function ToString() As String
                 Return String.Format("{{""name"":""{0}"",""path"":""{1}"",""type"":""{2}"",""size"":{3},""modified"":""{4}"",""public_key"":""{5}""}}", Name, Path, fileORfolder, Size, ModifiedDate, public_key)
             End Function
         End Class
 
         Public Class JSON_TreeArray(Of T)
+            Implements IEnumerable(Of T)
             Public Property items As New List(Of T)
+
+            Public Function GetEnumerator() As IEnumerator(Of T) Implements IEnumerable(Of T).GetEnumerator
+                Return items.GetEnumerator()
+            End Function
+
+            Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+                Return items.GetEnumerator()
+            End Function
         End Class
 
         Public Class JSONFilesandFolders
@@ -110,6 +149,7 @@ Namespace YandexDiskSDK
             Public Property RootName As String
             Public Property RootPublicUrl As String
             Public Property RootFileDirectUrl As String
+            Public Property owner As New JSON_User
             Public ReadOnly Property FoldersList As List(Of JSON_Item)
                 Get
                     Return Entries.items.Where(Function(i) i.fileORfolder = fileORfolder.dir).ToList()
@@ -157,6 +197,9 @@ Namespace YandexDiskSDK
         Function CopyFileFolder(Path As String, Destination As String, Overwrite As Boolean) As Task(Of Boolean)
         Function MoveFileFolder(Path As String, Destination As String, Overwrite As Boolean) As Task(Of Boolean)
         Function UploadFile(LocalFile As String, Path As String, Progress As IProgress(Of ReportStatus), Token As Threading.CancellationToken) As Task(Of Boolean)
+        Function ListAllResources() As Task(Of List(Of Diskinfos))
+        Function LatestUploadedFilesAsync(Limit As Integer, Progress As IProgress(Of ReportStatus)) As Task(Of JSON.JSON_TreeArray(Of JSON.JSON_Item))
+        Function ListPublicLink(Url As String, Path As String, Sort As utilitiez.Sort, Limit As Integer, OffSet As Integer, PreviewCrop As Boolean, PreviewSize As String) As Task(Of JSON.JSONFilesandFolders)
         Function DownloadFile(Url As String, OutputFolder As String, FileName As String, Progress As IProgress(Of ReportStatus), Token As Threading.CancellationToken) As Task(Of Boolean)
         Function Publish(Path As String, Share As Boolean) As Task(Of Boolean)
         Function UploadRemoteFile(Url As String, Path As String, FileName As String, DisableRedirects As Boolean) As Task(Of JSON.JSONLink)
@@ -439,6 +482,72 @@ Namespace YandexDiskSDK
                                 End Try
                                 Return True
                             End Function)
+        End Function
+
+        ''' <summary>Every item of the account, its public link where it has one.</summary>
+        Public Function ListAllResources() As Task(Of List(Of Diskinfos)) Implements IClient.ListAllResources
+            Return Task.Run(Function()
+                                Dim keys = PublicKeys()
+                                Return New DirectoryInfo(DiskFolder()).GetFileSystemInfos("*", SearchOption.AllDirectories).Select(Function(i) MakeItem(i, keys)).Select(Function(i) New Diskinfos With {.name = i.Name, .type = i.type, .path = i.Path, .publicurl = i.PublicUrl}).ToList()
+                            End Function)
+        End Function
+
+        ''' <summary>The account's newest files, Limit of them, newest first.</summary>
+        Public Function LatestUploadedFilesAsync(Limit As Integer, Progress As IProgress(Of ReportStatus)) As Task(Of JSON.JSON_TreeArray(Of JSON.JSON_Item)) Implements IClient.LatestUploadedFilesAsync
+            Return Task.Run(Function()
+                                Dim keys = PublicKeys()
+                                Dim files = New DirectoryInfo(DiskFolder()).GetFiles("*", SearchOption.AllDirectories).OrderByDescending(Function(f) f.LastWriteTimeUtc).Take(Limit).ToList()
+                                Dim result As New JSON.JSON_TreeArray(Of JSON.JSON_Item)
+                                For Each f In files
+                                    result.items.Add(MakeItem(f, keys))
+                                    Progress?.Report(New ReportStatus With {.BytesTransferred = result.items.Count, .TotalBytes = files.Count, .ProgressPercentage = result.items.Count * 100.0 / files.Count})
+                                Next
+                                Return result
+                            End Function)
+        End Function
+
+        ''' <summary>
+        ''' Lists the folder Path ("/" for its top) inside what a public link shares, whichever
+        ''' account shares it; the items' paths are relative to the shared folder.
+        ''' </summary>
+        Public Function ListPublicLink(Url As String, Path As String, Sort As utilitiez.Sort, Limit As Integer, OffSet As Integer, PreviewCrop As Boolean, PreviewSize As String) As Task(Of JSON.JSONFilesandFolders) Implements IClient.ListPublicLink
+            Return Task.Run(Function()
+                                Dim key = If(Url, "").TrimEnd("/"c).Split("/"c).Last()
+                                For Each acc In New DirectoryInfo(RootFolder).GetDirectories()
+                                    Dim owner As New YClient(File.ReadAllText(IO.Path.Combine(acc.FullName, "token")), utilitiez.DestinationType.disk, Nothing)
+                                    Dim sharedItem = owner.PublicKeys().FirstOrDefault(Function(k) k.Value = key)
+                                    If sharedItem.Key Is Nothing Then Continue For
+                                    Dim top = owner.Existing(sharedItem.Key)
+                                    Dim folder = owner.Existing(sharedItem.Key.TrimEnd("/"c) & "/" & If(Path, "/").Trim("/"c))
+                                    Dim inside = If(TypeOf folder Is DirectoryInfo, CType(folder, DirectoryInfo).GetFileSystemInfos(), {folder})
+                                    Dim all = inside.Select(Function(i) owner.MakeItem(i, New Dictionary(Of String, String))).OrderBy(Function(i) SortKey(i, Sort)).ToList()
+                                    For Each item In all
+                                        item.Path = "/" & item.Path.Substring(owner.ServicePath(top.FullName).Length).Trim("/"c)
+                                    Next
+                                    Dim page = all.Skip(OffSet).Take(If(Limit > 0, Limit, all.Count)).ToList()
+                                    Dim result As New JSON.JSONFilesandFolders With {
+                                        .RootName = top.Name,
+                                        .RootPublicUrl = PublicUrlOf(key),
+                                        .FoldersCount = page.Where(Function(i) i.fileORfolder = JSON.fileORfolder.dir).Count(),
+                                        .FilesCount = page.Where(Function(i) i.fileORfolder = JSON.fileORfolder.file).Count(),
+                                        .HasMore = Limit > 0 AndAlso OffSet + Limit < all.Count}
+                                    result.owner.login = acc.Name
+                                    result.owner.display_name = acc.Name
+                                    result.Entries.items = page
+                                    Return result
+                                Next
+                                Throw New YandexException("DiskNotFoundError: Resource not found.")
+                            End Function)
+        End Function
+
+        ''' <summary>The kind of a folder as the service describes it.</summary>
+        Public Shared Function GetMime_TypeByID(Type As Mime_Type) As MimeInfo
+            Return New MimeInfo With {.Description = If(Type = Mime_Type.FOLDER, "Folder", "File")}
+        End Function
+
+        ''' <summary>The kind of a file by its extension, as its MIME type.</summary>
+        Public Shared Function GetMime_TypeByExt(Ext As String) As MimeInfo
+            Return New MimeInfo With {.Description = System.Web.MimeMapping.GetMimeMapping("file" & Ext)}
         End Function
 
         ''' <summary>Shares the item with a new public key, or takes its key away.</summary>
