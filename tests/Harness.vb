@@ -235,3 +235,18 @@ Public Module Harness
         Return (If(Parent, Form.GrandRoot)).Nodes.Cast(Of CustomsItemNode).FirstOrDefault(Function(N) N._Name = Name)
     End Function
 End Module
+
+''' <summary>Tests that start signed in to a fresh account.</summary>
+Public MustInherit Class SignedInTests
+    Protected ReadOnly Form As MainForm
+
+    Protected Sub New()
+        MakeAccount()
+        CloseMain()
+        Form = SignIn()
+    End Sub
+
+    Protected Shared Function Disk(ParamArray Parts As String()) As String
+        Return Path.Combine({AccountDisk()}.Concat(Parts).ToArray())
+    End Function
+End Class

@@ -2,17 +2,7 @@ Imports System.IO
 Imports YandexDiskClient
 
 Public Class ItemTests
-    Private ReadOnly Form As MainForm
-
-    Public Sub New()
-        MakeAccount()
-        CloseMain()
-        Form = SignIn()
-    End Sub
-
-    Private Function Disk(ParamArray Parts As String()) As String
-        Return Path.Combine({AccountDisk()}.Concat(Parts).ToArray())
-    End Function
+    Inherits SignedInTests
 
     <Fact>
     Public Sub CreateFolderWithDefaultAndTypedName()

@@ -3,17 +3,7 @@ Imports System.Net
 Imports YandexDiskClient
 
 Public Class SharingTests
-    Private ReadOnly Form As MainForm
-
-    Public Sub New()
-        MakeAccount()
-        CloseMain()
-        Form = SignIn()
-    End Sub
-
-    Private Function Disk(ParamArray Parts As String()) As String
-        Return Path.Combine({AccountDisk()}.Concat(Parts).ToArray())
-    End Function
+    Inherits SignedInTests
 
     ''' <summary>Shares Node from its context menu; Answer runs on the share dialog, which is then closed.</summary>
     Private Function Share(Node As CustomsItemNode, Optional Answer As Action(Of _AddUrls) = Nothing) As String

@@ -3,13 +3,10 @@ Imports System.IO.Compression
 Imports YandexDiskClient
 
 Public Class TransferTests
-    Private ReadOnly Form As MainForm
+    Inherits SignedInTests
     Private ReadOnly Local As String
 
     Public Sub New()
-        MakeAccount()
-        CloseMain()
-        Form = SignIn()
         Local = LocalFolder("up")
         File.WriteAllText(Path.Combine(Local, "a.txt"), "aaa")
         File.WriteAllText(Path.Combine(Local, "b.txt"), "bb")
@@ -17,10 +14,6 @@ Public Class TransferTests
         File.WriteAllText(Path.Combine(Local, "Loc", "x.txt"), "x")
         File.WriteAllText(Path.Combine(Local, "Loc", "Sub", "y.txt"), "y")
     End Sub
-
-    Private Function Disk(ParamArray Parts As String()) As String
-        Return Path.Combine({AccountDisk()}.Concat(Parts).ToArray())
-    End Function
 
     <Fact>
     Public Sub UploadFilesFolderAndCompressedFolder()
