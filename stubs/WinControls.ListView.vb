@@ -226,12 +226,25 @@ Namespace WinControls.ListView
 
         Protected Overrides Sub OnItemCheck(e As ItemCheckEventArgs)
             If Not CType(Items(e.Index), TreeListNode).CheckBoxEnabled Then e.NewValue = CheckState.Unchecked
+            ' Only a click on the box itself checks a row: a ListView also flips it on a double-click
+            ' anywhere in the row, which here opens a folder; OnItemChecked undoes that.
+            Dim mouse = PointToClient(Cursor.Position)
+            _offTheBox = Not _undoing AndAlso MouseButtons <> MouseButtons.None AndAlso mouse.X >= Items(e.Index).GetBounds(ItemBoundsPortion.Icon).Left
             MyBase.OnItemCheck(e)
         End Sub
 
+        Private _offTheBox, _undoing As Boolean
+
         Protected Overrides Sub OnItemChecked(e As ItemCheckedEventArgs)
+            If _offTheBox Then
+                _offTheBox = False
+                _undoing = True
+                e.Item.Checked = Not e.Item.Checked
+                _undoing = False
+                Return
+            End If
             MyBase.OnItemChecked(e)
-            If _rebuilding Then Return
+            If _rebuilding OrElse _undoing Then Return
             Dim node = CType(e.Item, TreeListNode)
             If node.Checked AndAlso TurnoffChildrenChecksIfParentChecked Then node.CheckChildrenNodes = False
             RaiseEvent AfterCheckStateChanged(Me, New EventArgClasses.ContainerListViewEventArgs(node))

@@ -19,6 +19,7 @@ Public Module Harness
 
     ''' <summary>A fresh account: nested folders, files, an image, and 25 files in Many (more than LimitResults).</summary>
     Public Sub MakeAccount()
+        AnswerError = Nothing
         If Directory.Exists(DiskRoot) Then Directory.Delete(DiskRoot, True)
         Dim disk = AccountDisk()
         Directory.CreateDirectory(Path.Combine(disk, "Docs", "Inner"))

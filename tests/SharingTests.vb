@@ -155,7 +155,7 @@ Public Class SharingTests
         Answer(Of _LatestUploadedFiles)(Sub(D)
                                             D.T_limit.Text = "3"
                                             D.T_limit.PerformButtonClick()
-                                            WaitUntil(Function() D.ProgressBar1.Value = 100)
+                                            WaitUntil(Function() D.DataGridView1.Rows.Count = 3 AndAlso D.ProgressBar1.Value = 100)
                                             Names = D.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(D.Col_Name.Index).Value)).ToList()
                                             Assert.Equal("/Docs/newest.txt", CStr(D.DataGridView1.Rows(0).Cells(D.Col_Path.Index).Value))
                                             Assert.Equal("text/plain", CStr(D.DataGridView1.Rows(0).Cells(D.Col_Type.Index).Value))
