@@ -460,7 +460,7 @@ Partial Public Class MainForm
         DownloadCancel = New Threading.CancellationTokenSource
         ProgressIndicator1.Start()
         Try
-            Await DownloadItem(Node._Path, Dialog.SelectedPath)
+            Await DownloadItem((Await ydx.GetFileFolderMetadata(Node._Path, False, Nothing)).Entries.items(0), Dialog.SelectedPath)
             L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Download, String.Format("{0} <{1}> Downloaded to <{2}>", Node._FileOrFolder, Node._Path, Dialog.SelectedPath), Nothing)
             RefreshAfterDownload(FolderOf(Node))
         Catch ex As YandexException
@@ -472,16 +472,15 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>A file into LocalFolder, or a folder as a subfolder of it with all it holds.</summary>
-    Private Async Function DownloadItem(ItemPath As String, LocalFolder As String) As Task
-        Dim Item = (Await ydx.GetFileFolderMetadata(ItemPath, False, Nothing)).Entries.items(0)
+    Private Async Function DownloadItem(Item As JSON_Item, LocalFolder As String) As Task
         If Item.fileORfolder = fileORfolder.file Then
             Await ydx.DownloadFile(Item.FileDirectUrl, LocalFolder, Item.Name, DWprog_ReportCls, DownloadCancel.Token)
             Exit Function
         End If
         Dim Folder = Path.Combine(LocalFolder, Item.Name)
         Directory.CreateDirectory(Folder)
-        For Each Child In (Await ydx.ListAllFilesAndFolders(ItemPath, utilitiez.Fields.items, 0, 0, False, Nothing, utilitiez.Sort._name)).Entries.items
-            Await DownloadItem(Child.Path, Folder)
+        For Each Child In (Await ydx.ListAllFilesAndFolders(Item.Path, utilitiez.Fields.items, 0, 0, False, Nothing, utilitiez.Sort._name)).Entries.items
+            Await DownloadItem(Child, Folder)
         Next
     End Function
 
