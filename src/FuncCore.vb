@@ -29,7 +29,14 @@ Public Module FuncCore
     ''' <summary>Drops a menu from the box's button that opens, or copies, the address where the service grants a token.</summary>
     Public Function TokenContextMenu(Url As String, Box As TextboxButton, Service As String) As ContextMenuStrip
         Dim menu As New ContextMenuStrip
-        menu.Items.Add(String.Format("Get {0} token (one year)", Service), Nothing, Sub() Process.Start(Url))
+        menu.Items.Add(String.Format("Get {0} token (one year)", Service), Nothing, Sub()
+                                                                                      Try
+                                                                                          Process.Start(Url)
+                                                                                      Catch ex As ComponentModel.Win32Exception
+                                                                                          Clipboard.SetText(Url)
+                                                                                          MsgBox("No browser could open the address, so it was copied to the clipboard:" & vbNewLine & Url)
+                                                                                      End Try
+                                                                                  End Sub)
         menu.Items.Add("Copy the link", Nothing, Sub() Clipboard.SetText(Url))
         Box.Button.ContextMenuStrip = menu
         menu.Show(Box.Button, New Point(0, Box.Button.Height))

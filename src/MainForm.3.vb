@@ -130,6 +130,7 @@ Partial Public Class MainForm
             ' must be a CustomsItemNode.
             Dim lst = TreeListView1.CheckedItems.Cast(Of Object)().Select(Function(x) CType(x, CustomsItemNode)).Select(Function(x) New String() {x._Name}).ToList()
 
+            File.Delete(sfd.FileName)
             Dim fl As New FileInfo(sfd.FileName)
             Using ep As New ExcelPackage(fl)
                 Dim DownloadsWorksheet = ep.Workbook.Worksheets.Add("Uptobox_Sheet")

@@ -14,7 +14,7 @@ Partial Public Class MainForm
     Private Async Sub LoginToDisk() Handles B_login.Click
         Dim LoginDialog As New _login()
         If LoginDialog.ShowDialog() = DialogResult.OK Then
-            GrandRoot.Nodes.Clear()
+            TreeListView1.Nodes.Clear()
             TreeListView1.Refresh()
             ' The tree is already cleared at this point, so cancelling with an empty token
             ' leaves an empty view. The progress indicator has not started yet, so there is
@@ -98,9 +98,9 @@ Partial Public Class MainForm
         Await RefreshAfterTaskFire(Node, False)
     End Sub
 
-    Private Async Sub RefreshAfterUpload(Node As CustomsItemNode)
+    Private Async Function RefreshAfterUpload(Node As CustomsItemNode) As Task
         Await RefreshAfterTaskFire(Node, False)
-    End Sub
+    End Function
 
     Private Async Sub RefreshAfterFolderUpload(Node As CustomsItemNode)
         Await RefreshAfterTaskFire(Node, False)
@@ -380,7 +380,7 @@ Partial Public Class MainForm
     ''' <summary>Uploads the local files into Target and refreshes it.</summary>
     Friend Async Function UploadInto(Files As IEnumerable(Of String), Target As CustomsItemNode) As Task(Of Boolean)
         Dim Done = Await UploadFiles(Files, Target._Path)
-        If Done Then RefreshAfterUpload(Target)
+        If Done Then Await RefreshAfterUpload(Target)
         Return Done
     End Function
 
@@ -504,7 +504,7 @@ Partial Public Class MainForm
             Dim Metadata = Await ydx.GetFileFolderMetadata(Node._Path, False, Nothing)
             Await ExpClnt.SendUrl(Service, Metadata.RootFileDirectUrl, Node._Name)
             L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.SendURL, String.Format("File <{0}> Sent to {1}", Node._Name, Service), Nothing)
-        Catch ex As Exception When TypeOf ex Is YandexException OrElse TypeOf ex Is Net.WebException
+        Catch ex As Exception When TypeOf ex Is YandexException OrElse TypeOf ex Is Net.WebException OrElse TypeOf ex Is ArgumentNullException
             ThrowError(ex.Message)
         End Try
         ProgressIndicator1.Stop()

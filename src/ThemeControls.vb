@@ -236,6 +236,17 @@ Public Class ToolStripCrumbEX
         MyBase.New(New CrumbEX())
     End Sub
 
+    ''' <summary>The size given here is the least the crumb takes, as a host is sized by its control's preferred size.</summary>
+    Public Shadows Property Size As Size
+        Get
+            Return MyBase.Size
+        End Get
+        Set(value As Size)
+            Control.MinimumSize = value
+            MyBase.Size = value
+        End Set
+    End Property
+
     Public Property FullPath As String
         Get
             Return CType(Control, CrumbEX).FullPath

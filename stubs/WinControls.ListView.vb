@@ -250,6 +250,31 @@ Namespace WinControls.ListView
             RaiseEvent AfterCheckStateChanged(Me, New EventArgClasses.ContainerListViewEventArgs(node))
         End Sub
 
+        ''' <summary>Every checked node, on show or inside a closed one.</summary>
+        Public Shadows ReadOnly Property CheckedItems As List(Of TreeListNode)
+            Get
+                Dim all As New List(Of TreeListNode)
+                Dim walk As Action(Of Collections.TreeListNodeCollection) = Sub(level)
+                                                                               For Each node In level
+                                                                                   If node.Checked Then all.Add(node)
+                                                                                   walk(node.Nodes)
+                                                                               Next
+                                                                           End Sub
+                walk(Nodes)
+                Return all
+            End Get
+        End Property
+
+        ''' <summary>A press on a row selects it, as a click does, before the handlers see the press.</summary>
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            Dim row = GetItemAt(e.X, e.Y)
+            If row IsNot Nothing AndAlso Not row.Selected AndAlso ModifierKeys = Keys.None Then
+                SelectedItems.Clear()
+                row.Selected = True
+            End If
+            MyBase.OnMouseDown(e)
+        End Sub
+
         ''' <summary>A double-click opens or closes a node that has children, then reaches the handlers.</summary>
         Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
             Dim node = TryCast(GetItemAt(e.X, e.Y), TreeListNode)

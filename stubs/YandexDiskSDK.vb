@@ -573,7 +573,9 @@ Namespace YandexDiskSDK
             Return Task.Run(Function()
                                 Dim folder = TryCast(Existing(Path), DirectoryInfo)
                                 If folder Is Nothing Then Throw New YandexException("DiskNotFoundError: Resource not found.")
-                                Dim name = If(String.IsNullOrEmpty(FileName), IO.Path.GetFileName(New Uri(Url).LocalPath), FileName)
+                                Dim address As Uri = Nothing
+                                If Not Uri.TryCreate(Url, UriKind.Absolute, address) Then Throw New YandexException("FieldValidationError: Error validating field ""url""")
+                                Dim name = If(String.IsNullOrEmpty(FileName), IO.Path.GetFileName(address.LocalPath), FileName)
                                 Dim job = Guid.NewGuid().ToString("N")
                                 Dim state = OperationFile(job)
                                 IO.File.WriteAllText(state, utilitiez.yandexdisk_syncStatus.incomplete.ToString())

@@ -21,6 +21,7 @@ Public Class BrowseTests
         Assert.Equal("25", Form.L_FileCount.Text)
         Assert.False(Form.B_LoadMore.Enabled)
         Assert.Equal("disk:/Many", Form.CrumbEX1.FullPath)
+        Assert.Equal(800, Form.CrumbEX1.Control.Width)
 
         File.WriteAllText(Path.Combine(AccountDisk(), "Many", "a.txt"), "n")
         Pick(Many)
@@ -40,8 +41,8 @@ Public Class BrowseTests
     Public Sub ContextMenuFollowsSelectedItem()
         Dim Form = SignIn()
         Dim Readme = NodeNamed(Form, "readme.txt")
-        Pick(Readme)
-        Raise(Form.TreeListView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+        Pick(NodeNamed(Form, "Docs"))
+        Raise(Form.TreeListView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, Readme.Bounds.X + 5, Readme.Bounds.Y + 2, 0))
         Assert.Equal("readme.txt", Form.TheSelectedNodeNameToolStripMenuItem.Text)
         Form.ContextMenuStrip2.Show(Form, New Drawing.Point(10, 10))
         Pump()

@@ -74,11 +74,16 @@ Public Class ItemTests
         Assert.True(File.Exists(Path.Combine(DiskRoot, Login, "trash", "readme.txt")))
         Assert.Null(NodeNamed(Form, "readme.txt"))
 
+        Dim Docs = NodeNamed(Form, "Docs")
+        DoubleClick(Form, Docs)
+        NodeNamed(Form, "Inner", Docs).Checked = True
+        Docs.Collapse()
         NodeNamed(Form, "photo.png").Checked = True
         NodeNamed(Form, "Many").Checked = True
         Messages(DialogResult.Yes)
         Form.DeleteAllCheckedItems.PerformClick()
         Idle(Form)
+        Assert.False(Directory.Exists(Disk("Docs", "Inner")))
         Assert.False(Directory.Exists(Disk("Many")))
         Assert.False(File.Exists(Disk("photo.png")))
         Assert.Equal({"Docs"}, Form.GrandRoot.Nodes.Cast(Of CustomsItemNode).Select(Function(N) N._Name).ToArray())
@@ -153,6 +158,10 @@ Public Class ItemTests
         Assert.Equal("f01.txt,1 B," & NodeNamed(Form, "f01.txt", Many)._ModifiedDate, Lines(0))
         AnswerFileDialog("Save Excel File", Xlsx)
         Form.ExcelToolStripMenuItem1.PerformClick()
+        Dim Asked = Messages()
+        AnswerFileDialog("Save Excel File", Xlsx)
+        Form.ExcelToolStripMenuItem1.PerformClick()
+        Assert.Contains("overwrite", Asked.Single())
         Using Package As New OfficeOpenXml.ExcelPackage(New FileInfo(Xlsx))
             Dim Sheet = Package.Workbook.Worksheets(1)
             Assert.Equal(20, Sheet.Dimension.Rows)

@@ -20,6 +20,8 @@ Public Class SignInTests
         Dim Saved = ReadOnlySettings.CLoginAPI.Select.Collection.Yandex().Single(Function(L) L.Token = Token)
         Assert.True(Saved._UsedDate >= Started)
         Assert.Contains(LogEntries(), Function(E) E.Task = LoggingTable.LoggingEnum.Login AndAlso E.Description.Contains(Login))
+        SignIn()
+        WaitUntil(Function() Form.TreeListView1.Nodes.Count = 1 AndAlso Form.GrandRoot.Nodes.Count = 4)
         CloseMain()
     End Sub
 
@@ -92,8 +94,14 @@ Public Class SignInTests
             D.T_AccessToken.PerformButtonClick()
             Dim Menu = D.T_AccessToken.Button.ContextMenuStrip
             Assert.Contains(Menu.Items.Cast(Of ToolStripItem), Function(I) I.Text.Contains("token"))
+            Dim Address = YandexDiskSDK.GetToken.OneYearToken(YandexDiskSDK.utilitiez.ResponseType.token, "YOUR_YANDEX_CLIENT_ID")
             Menu.Items(1).PerformClick()
-            Assert.Equal(YandexDiskSDK.GetToken.OneYearToken(YandexDiskSDK.utilitiez.ResponseType.token, "YOUR_YANDEX_CLIENT_ID"), Clipboard.GetText())
+            Assert.Equal(Address, Clipboard.GetText())
+            Clipboard.Clear()
+            Dim Seen = Messages()
+            Menu.Items(0).PerformClick()
+            Assert.Contains(Address, Seen.Single())
+            Assert.Equal(Address, Clipboard.GetText())
             Menu.Close()
         End Using
         CloseMain()

@@ -108,6 +108,11 @@ Public Class TransferTests
         WaitUntil(Function() Basket.ListView1.Items.Cast(Of ListViewItem).All(Function(R) R.SubItems(2).Text = "Uploaded"))
         Assert.True(File.Exists(Disk("Docs", "a.txt")))
         Assert.True(File.Exists(Disk("Docs", "b.txt")))
+        Dim Docs = NodeNamed(Form, "Docs")
+        Dim Listed = -1
+        Form.UploadInto({Path.Combine(Local, "Loc", "x.txt")}, Docs).ContinueWith(Sub(T) Listed = Docs.Nodes.Count, TaskContinuationOptions.ExecuteSynchronously)
+        WaitUntil(Function() Listed >= 0)
+        Assert.Equal(4, Listed)
         Basket.Close()
         Pump()
         Assert.False(Form.B_UploadBasket.Checked)
@@ -132,14 +137,16 @@ Public Class TransferTests
     <Fact>
     Public Sub UploadFromUrlsAndAsyncTasksStatus()
         Pick(NodeNamed(Form, "Docs"))
-        Dim Lines = String.Join(vbCrLf, New Uri(Path.Combine(Local, "a.txt")).AbsoluteUri, New Uri(Path.Combine(Local, "b.txt")).AbsoluteUri & "*named.txt", "file:///nowhere/missing.txt")
+        Dim Lines = String.Join(vbCrLf, New Uri(Path.Combine(Local, "a.txt")).AbsoluteUri, "", New Uri(Path.Combine(Local, "b.txt")).AbsoluteUri & "*named.txt", "file:///nowhere/missing.txt")
         Answer(Of _AddUrls)(Sub(D)
                                 D.T_UrlsLines.Text = Lines
                                 D.B_OK.PerformClick()
                             End Sub)
+        Dim Seen = Messages()
         Form.MB_UploadUrl.PerformClick()
         Idle(Form)
         WaitUntil(Function() File.Exists(Disk("Docs", "a.txt")) AndAlso File.Exists(Disk("Docs", "named.txt")))
+        Assert.Contains("url", Seen.Single())
         Dim Statuses As List(Of String) = Nothing
         Dim Left = -1
         Answer(Of _RemoteUploadStatus)(Sub(D)
@@ -184,5 +191,10 @@ Public Class TransferTests
         Next
         Assert.Equal(100, CInt(Form.ISProgressPar_Upload.Value))
         Assert.Equal(4, LogEntries().Where(Function(E) E.Task = LoggingTable.LoggingEnum.SendURL).Count())
+        Pick(NodeNamed(Form, "Docs"))
+        Dim Seen = Messages()
+        Form.MB_Dropbox.PerformClick()
+        Idle(Form)
+        Assert.Single(Seen)
     End Sub
 End Class
