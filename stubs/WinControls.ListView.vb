@@ -265,14 +265,30 @@ Namespace WinControls.ListView
             End Get
         End Property
 
-        ''' <summary>A press on a row selects it, as a click does, before the handlers see the press.</summary>
+        Private _kept As List(Of ListViewItem)
+
+        ''' <summary>A press on a row selects it, as a click does, before the handlers see the press;
+        ''' a press on no row keeps the selection, which the ListView empties when the button rises.</summary>
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             Dim row = GetItemAt(e.X, e.Y)
             If row IsNot Nothing AndAlso Not row.Selected AndAlso ModifierKeys = Keys.None Then
                 SelectedItems.Clear()
                 row.Selected = True
             End If
+            _kept = If(row Is Nothing, SelectedItems.Cast(Of ListViewItem).ToList(), Nothing)
             MyBase.OnMouseDown(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            If _kept IsNot Nothing AndAlso SelectedItems.Count = 0 Then
+                _rebuilding = True
+                For Each item In _kept.Where(Function(i) i.ListView Is Me)
+                    item.Selected = True
+                Next
+                _rebuilding = False
+            End If
+            _kept = Nothing
+            MyBase.OnMouseUp(e)
         End Sub
 
         ''' <summary>A double-click opens or closes a node that has children, then reaches the handlers.</summary>

@@ -44,6 +44,18 @@ Public Class BrowseTests
         Pick(NodeNamed(Form, "Docs"))
         Raise(Form.TreeListView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, Readme.Bounds.X + 5, Readme.Bounds.Y + 2, 0))
         Assert.Equal("readme.txt", Form.TheSelectedNodeNameToolStripMenuItem.Text)
+        ' A right press on empty space, through the ListView's own rows control (Mono's item_control).
+        Dim Rows = DirectCast(GetType(ListView).GetField("item_control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Form.TreeListView1), Control)
+        Dim Below As New MouseEventArgs(MouseButtons.Right, 1, 5, Rows.Height - 5, 0)
+        Raise(Rows, "OnMouseDown", Below)
+        Raise(Rows, "OnMouseUp", Below)
+        Dim Listed As String = Nothing
+        Answer(Of _Move)(Sub(D)
+                             Listed = CStr(D.DataGridView1.Rows(0).Cells("Col_NewNam").Value)
+                             D.Close()
+                         End Sub)
+        Form.MB_Copy.PerformClick()
+        Assert.Equal("readme.txt", Listed)
         Form.ContextMenuStrip2.Show(Form, New Drawing.Point(10, 10))
         Pump()
         Assert.True(Form.MB_Rename.Enabled)
