@@ -48,12 +48,15 @@ Partial Public Class MainForm
     Private Sub TreeListView1_MouseDown(sender As Object, e As MouseEventArgs) Handles TreeListView1.MouseDown
         Try
             ' The context menu is only attached on a right click while something is selected, and
-            ' it shows that item's name and tag.
+            ' it shows that item's name and tag; a right click with nothing selected (a refresh
+            ' empties the selection) takes it off again.
             If TreeListView1.Nodes.Count > 0 AndAlso TreeListView1.SelectedItems.Count > 0 AndAlso e.Button = MouseButtons.Right Then
                 TreeListView1.SelectedItems(0).Selected = True
                 TheSelectedNodeNameToolStripMenuItem.Text = TreeListView1.SelectedItems(0).Text
                 TheSelectedNodeNameToolStripMenuItem.Tag = TreeListView1.SelectedItems(0).Tag
                 TreeListView1.ContextMenuStrip = ContextMenuStrip2
+            ElseIf e.Button = MouseButtons.Right Then
+                TreeListView1.ContextMenuStrip = Nothing
             End If
         Catch ex As Exception
             MsgBox(ex.Message)

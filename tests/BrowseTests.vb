@@ -68,6 +68,10 @@ Public Class BrowseTests
         Assert.False(Form.MB_Rename.Enabled)
         Assert.True(Form.MB_CreateNewFolder.Enabled)
         Form.ContextMenuStrip2.Close()
+        ' With nothing selected, as after a refresh, a right press on empty space opens no menu.
+        Form.TreeListView1.SelectedItems.Clear()
+        Raise(Rows, "OnMouseDown", Below)
+        Assert.Null(Form.TreeListView1.ContextMenuStrip)
         CloseMain()
     End Sub
 
