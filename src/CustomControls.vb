@@ -44,7 +44,7 @@ Public Class DataGridViewRowEX
         ElseIf type = "dir" Then
             Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),
                                                          .Value = ImageToByteArray(My.Resources.folder16)})
-        ElseIf type = "Root" Then
+        ElseIf Me._Type = "Root" Then
             Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),
                                                          .Value = ImageToByteArray(My.Resources.homepage_16)})
         End If
@@ -57,7 +57,7 @@ Public Class DataGridViewRowEX
 
         ' Folders and the root get blank images in the download and cancel cells, so no buttons
         ' show for them.
-        If type = "dir" OrElse type = "Root" Then
+        If Me._Type = "dir" OrElse Me._Type = "Root" Then
             Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),
                                                          .Value = ImageToByteArray(My.Resources.EmptyPng)})
             Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),

@@ -121,12 +121,12 @@ Partial Public Class MainForm
 
         Dim sfd As New DeQma.FileFolderDialogs.VistaSaveFileDialog
         With sfd
-            .Filter = "Excel 2003|*.xls|Excel 2007+|*.xlsx"
+            .Filter = "Excel 2007+|*.xlsx"
             .Title = "Save Excel File"
             .AddExtension = True
             .FilterIndex = 0
             .SupportMultiDottedExtensions = False
-            .DefaultExt = ".xls"
+            .DefaultExt = ".xlsx"
         End With
         If sfd.ShowDialog = DialogResult.OK AndAlso Not String.IsNullOrEmpty(sfd.FileName) Then
             ' One row per checked item with a single cell holding the name. Every checked item

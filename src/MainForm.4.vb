@@ -154,7 +154,14 @@ Partial Public Class MainForm
         ' here.
         Dim Paging As Pageing = DirectCast(B_LoadMore.Tag, Pageing)
         ProgressIndicator1.Start()
-        Dim Result As JSONFilesandFolders = Await ydx.ListAllFilesAndFolders(Paging.Root._Path, CType(2, utilitiez.Fields), Paging.Limit, Paging.OffSet, True, "S", CType(1, utilitiez.Sort))
+        Dim Result As JSONFilesandFolders
+        Try
+            Result = Await ydx.ListAllFilesAndFolders(Paging.Root._Path, CType(2, utilitiez.Fields), Paging.Limit, Paging.OffSet, True, "S", CType(1, utilitiez.Sort))
+        Catch ex As YandexException
+            ' ThrowError stops the indicator; the button stays enabled for another try.
+            ThrowError(ex.Message)
+            Exit Sub
+        End Try
         ' Counts add up across pages: 12 folders on the first page plus 8 here shows 20. This
         ' parses the label text, so the label must already hold a number set by
         ' Get_FoldersFiles.

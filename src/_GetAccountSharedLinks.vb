@@ -49,12 +49,12 @@ Public Class _GetAccountSharedLinks
     Private Sub B_ExportToExecl_Click(sender As Object, e As EventArgs) Handles B_ExportToExecl.Click
         ProgressIndicator1.Start()
         Dim sfd As New VistaSaveFileDialog
-        sfd.Filter = "Excel 2003|*.xls|Excel 2007+|*.xlsx"
+        sfd.Filter = "Excel 2007+|*.xlsx"
         sfd.Title = "Save Excel File"
         sfd.AddExtension = True
         sfd.FilterIndex = 0
         sfd.SupportMultiDottedExtensions = False
-        sfd.DefaultExt = ".xls"
+        sfd.DefaultExt = ".xlsx"
         If sfd.ShowDialog = Windows.Forms.DialogResult.OK AndAlso Not String.IsNullOrEmpty(sfd.FileName) Then
             Dim Dr As List(Of String()) = DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(R0W) New String() {R0W.Cells("Col_Name").Value, R0W.Cells("Col_Type").Value, R0W.Cells("Col_Url").Value}).ToList()
             File.Delete(sfd.FileName)

@@ -7,8 +7,9 @@ Public Class _LatestUploadedFiles
 
 
     Private Async Sub T_limit_BTNButtonClicked(sender As Object, e As EventArgs) Handles T_limit.BTNButtonClicked
-        ' CInt throws on empty or non-numeric text.
-        Dim limit = CInt(T_limit.Text)
+        ' Empty or non-numeric text lists nothing.
+        Dim limit As Integer
+        If Not Integer.TryParse(T_limit.Text, limit) Then Exit Sub
         Dim r = Await MainForm.ydx.LatestUploadedFilesAsync(limit, New Progress(Of ReportStatus)(Sub(ReportClass) ProgressBar1.Value = CInt(ReportClass.ProgressPercentage)))
 
         ' The bar showed the download and restarts at 0 to track filling the grid.

@@ -39,7 +39,7 @@ Partial Public Class _Move
         Dim itm As DataGridViewTextBoxCell = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex)
         ' Only the extension is hidden during the edit, e.g. "report.pdf" shows as "report", and
         ' CellEndEdit adds ".pdf" back.
-        itm.Value = If(String.IsNullOrEmpty(OriginalExtension), itm.Value.ToString(), itm.Value.ToString.Replace(OriginalExtension, String.Empty))
+        itm.Value = If(String.IsNullOrEmpty(OriginalExtension), itm.Value.ToString(), itm.Value.ToString.Remove(itm.Value.ToString.Length - OriginalExtension.Length))
     End Sub
 
     Private Sub DataGridView1_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit

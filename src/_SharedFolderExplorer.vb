@@ -15,6 +15,8 @@ Partial Public Class _SharedFolderExplorer
 
             Dim a = Await MainForm.ydx.ListPublicLink(T_sharedfolderurl.Text, _Path, 1, 300, 0, True, "S")
             Dim publicFolder As YandexDiskSDK.JSON.JSONFilesandFolders = a
+            ' As in Get_Folders, a Nothing listing adds no rows.
+            If publicFolder Is Nothing OrElse publicFolder.Entries Is Nothing Then Exit Try
             L_PublicFolderName.Text = publicFolder.RootName
             L_OwnerName.Text = publicFolder.owner.display_name
             L_FoldersCount.Text = publicFolder.FoldersCount

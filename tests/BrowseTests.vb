@@ -34,6 +34,14 @@ Public Class BrowseTests
         Idle(Form)
         Assert.NotNull(NodeNamed(Form, "top.txt"))
         Assert.Empty(NodeNamed(Form, "Many").Nodes)
+
+        DoubleClick(Form, NodeNamed(Form, "Many"))
+        Directory.Delete(Path.Combine(AccountDisk(), "Many"), True)
+        Dim Seen = Messages()
+        Form.B_LoadMore.PerformClick()
+        WaitUntil(Function() Seen.Count > 0)
+        Assert.StartsWith("DiskNotFoundError", Seen(0))
+        Assert.False(Form.ProgressIndicator1.IsRunning)
         CloseMain()
     End Sub
 

@@ -89,14 +89,17 @@ Public Class ItemTests
         Assert.Equal({"Docs"}, Form.GrandRoot.Nodes.Cast(Of CustomsItemNode).Select(Function(N) N._Name).ToArray())
     End Sub
 
-    ''' <summary>Answers the _Move window: picks the folder Target under Home, gives new names, sets Overwrite, starts.</summary>
+    ''' <summary>Answers the _Move window: picks the folder Target under Home, types new names (without the extension, which the cell hides while edited; "" leaves a name as it is), sets Overwrite, starts.</summary>
     Private Sub AnswerMove(Target As String, Overwrite As Boolean, ParamArray NewNames As String())
         Answer(Of _Move)(Sub(D)
                              WaitUntil(Function() D.VistaTreeView1.Nodes.Count > 0 AndAlso D.VistaTreeView1.Nodes(0).Nodes.Count > 0)
                              D.VistaTreeView1.SelectedNode = D.VistaTreeView1.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(N) N.Text = Target)
                              Raise(D.VistaTreeView1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                              For i = 0 To NewNames.Length - 1
-                                 D.DataGridView1.Rows(i).Cells("Col_NewNam").Value = NewNames(i)
+                                 D.DataGridView1.CurrentCell = D.DataGridView1.Rows(i).Cells("Col_NewNam")
+                                 D.DataGridView1.BeginEdit(True)
+                                 If NewNames(i) <> "" Then D.DataGridView1.EditingControl.Text = NewNames(i)
+                                 D.DataGridView1.EndEdit()
                              Next
                              D.CB_Overwrite.Checked = Overwrite
                              D.B_Start.PerformClick()
@@ -111,9 +114,13 @@ Public Class ItemTests
         AnswerMove("Docs", False, "copy.txt")
         Form.MB_Copy.PerformClick()
         Idle(Form)
-        Assert.Equal("hello", File.ReadAllText(Disk("Docs", "copy.txt")))
+        Assert.Equal("hello", File.ReadAllText(Disk("Docs", "copy.txt.txt")))
         Assert.True(File.Exists(Disk("readme.txt")))
-        Assert.NotNull(NodeNamed(Form, "copy.txt", Docs))
+        Pick(NodeNamed(Form, "copy.txt.txt", Docs))
+        AnswerMove("Many", False, "")
+        Form.MB_Copy.PerformClick()
+        Idle(Form)
+        Assert.True(File.Exists(Disk("Many", "copy.txt.txt")))
 
         NodeNamed(Form, "readme.txt").Checked = True
         NodeNamed(Form, "photo.png").Checked = True
@@ -156,7 +163,7 @@ Public Class ItemTests
         Dim Lines = File.ReadAllLines(Txt)
         Assert.Equal(20, Lines.Length)
         Assert.Equal("f01.txt,1 B," & NodeNamed(Form, "f01.txt", Many)._ModifiedDate, Lines(0))
-        AnswerFileDialog("Save Excel File", Xlsx)
+        AnswerFileDialog("Save Excel File", Path.ChangeExtension(Xlsx, Nothing))
         Form.ExcelToolStripMenuItem1.PerformClick()
         Dim Asked = Messages()
         AnswerFileDialog("Save Excel File", Xlsx)

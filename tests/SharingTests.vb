@@ -77,13 +77,15 @@ Public Class SharingTests
         File.Delete(Txt)
         File.Delete(Xlsx)
         Dim Status As String = Nothing
+        Dim Saved As Boolean
         Answer(Of _GetAccountSharedLinks)(Sub(D)
                                               WaitUntil(Function() Not D.ProgressIndicator1.IsRunning AndAlso D.DataGridView1.RowCount > 0)
                                               Status = D.L_status.Text
                                               AnswerFileDialog("Save Text File", Txt)
                                               D.B_ExportToTxt.PerformClick()
-                                              AnswerFileDialog("Save Excel File", Xlsx)
+                                              AnswerFileDialog("Save Excel File", Path.ChangeExtension(Xlsx, Nothing))
                                               D.B_ExportToExecl.PerformClick()
+                                              Saved = File.Exists(Xlsx)
                                               Messages()
                                               AnswerFileDialog("Save Excel File", Xlsx)
                                               D.B_ExportToExecl.PerformClick()
@@ -92,6 +94,7 @@ Public Class SharingTests
         Form.MB_GetAccountSharedLinks.PerformClick()
         WaitUntil(Function() Status IsNot Nothing)
         Assert.Equal("2 items", Status)
+        Assert.True(Saved)
         Dim Lines = File.ReadAllLines(Txt)
         Assert.Equal(2, Lines.Length)
         Assert.Contains(Lines, Function(L) L.StartsWith("Docs,dir,https://yadi.sk/d/"))
