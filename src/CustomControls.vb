@@ -125,7 +125,7 @@ Public Class DataGridViewProgressCell
     Inherits DataGridViewImageCell
 
     Public Sub New()
-        ValueType = Type.GetType("Integer")
+        ValueType = GetType(Integer)
     End Sub
 
     ''' <summary>

@@ -524,8 +524,8 @@ Partial Public Class MainForm
         ' file.
         Dim TargetNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Directory OrElse SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
         Using UrlsDialog As New _AddUrls()
-            If UrlsDialog.ShowDialog() = DialogResult.OK AndAlso Not String.IsNullOrEmpty(UrlsDialog.L_Urls.Text) Then
-                Dim Urls As List(Of String) = UrlsDialog.T_UrlsLines.Lines.Select(Function(Line) Line.Trim()).ToList()
+            If UrlsDialog.ShowDialog() = DialogResult.OK AndAlso Not String.IsNullOrEmpty(UrlsDialog.T_UrlsLines.Text) Then
+                Dim Urls As List(Of String) = UrlsDialog.T_UrlsLines.Lines.Select(Function(Line) Line.Trim()).Where(Function(Line) Line <> String.Empty).ToList()
                 For Each Url As String In Urls
                     ' Each URL has its own try, so one failed URL is reported and the loop
                     ' moves on to the next.

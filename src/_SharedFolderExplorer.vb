@@ -53,11 +53,11 @@ Partial Public Class _SharedFolderExplorer
                 ' The row's constructor sets its cell values and images.
                 Dim ItemNode As DataGridViewRowEX = Me.MaKeSingleRow(itm)
                 Me.DataGridView1.Rows.Add(ItemNode)
-                ' With _LOop True, every dir item is listed in turn. Its rows go to the end of the
-                ' grid, not directly under their parent row.
+                ' With _LOop True, every dir item is listed in turn, its rows following it before
+                ' the next item; a failed listing reaches the caller's catch.
                 If _LOop Then
                     If itm.fileORfolder = YandexDiskSDK.JSON.fileORfolder.dir Then
-                        Call Get_Folders(ItemNode, True)
+                        Await Get_Folders(ItemNode, True)
                     End If
                 End If
             Next

@@ -41,13 +41,13 @@ Public Class _login
 
         Dim ObjUpdated = ReadOnlySettings.CLoginAPI.Insert.Yandex(obj)
 
+        ' A failed insert leaves the dialog open, so the caller never gets an earlier login.
         If ObjUpdated = True Then
 
             LoginNode = obj
+            DialogResult = System.Windows.Forms.DialogResult.OK
         End If
 
-        ' OK is returned even when the insert fails; LoginNode then keeps its earlier value.
-        DialogResult = System.Windows.Forms.DialogResult.OK
         ProgressIndicator1.Stop()
 
     End Sub

@@ -142,11 +142,11 @@ Public Class TransferTests
                                 D.T_UrlsLines.Text = Lines
                                 D.B_OK.PerformClick()
                             End Sub)
-        Dim Seen = Messages()
+        Dim Boxes = Unanswered.Count
         Form.MB_UploadUrl.PerformClick()
         Idle(Form)
         WaitUntil(Function() File.Exists(Disk("Docs", "a.txt")) AndAlso File.Exists(Disk("Docs", "named.txt")))
-        Assert.Contains("url", Seen.Single())
+        Assert.Equal(Boxes, Unanswered.Count)
         Dim Statuses As List(Of String) = Nothing
         Dim Left = -1
         Answer(Of _RemoteUploadStatus)(Sub(D)
