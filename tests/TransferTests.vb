@@ -137,16 +137,16 @@ Public Class TransferTests
     <Fact>
     Public Sub UploadFromUrlsAndAsyncTasksStatus()
         Pick(NodeNamed(Form, "Docs"))
-        Dim Lines = String.Join(vbCrLf, New Uri(Path.Combine(Local, "a.txt")).AbsoluteUri, "", New Uri(Path.Combine(Local, "b.txt")).AbsoluteUri & "*named.txt", "file:///nowhere/missing.txt")
+        Dim Lines = String.Join(vbCrLf, New Uri(Path.Combine(Local, "a.txt")).AbsoluteUri, "not a url", New Uri(Path.Combine(Local, "b.txt")).AbsoluteUri & "*named.txt", "file:///nowhere/missing.txt")
         Answer(Of _AddUrls)(Sub(D)
                                 D.T_UrlsLines.Text = Lines
                                 D.B_OK.PerformClick()
                             End Sub)
-        Dim Boxes = Unanswered.Count
+        Dim Seen = Messages()
         Form.MB_UploadUrl.PerformClick()
         Idle(Form)
         WaitUntil(Function() File.Exists(Disk("Docs", "a.txt")) AndAlso File.Exists(Disk("Docs", "named.txt")))
-        Assert.Equal(Boxes, Unanswered.Count)
+        Assert.Contains("url", Seen.Single())
         Dim Statuses As List(Of String) = Nothing
         Dim Left = -1
         Answer(Of _RemoteUploadStatus)(Sub(D)
