@@ -77,7 +77,7 @@ Public Class CustomsItemNode
     ''' The values are 0, 1 and 2 in declaration order. Inserting a member in the middle shifts any
     ''' value stored as an integer.
     ''' </summary>
-    Public Enum TyPeEnum As Integer
+    Public Enum TypeEnum As Integer
         File
         Directory
         Root
@@ -109,7 +109,7 @@ Public Class CustomsItemNode
     ''' <summary>
     ''' A new node counts as a File until the caller sets it to Directory or Root.
     ''' </summary>
-    Public Property _FileOrFolder As TyPeEnum = TyPeEnum.File
+    Public Property _FileOrFolder As TypeEnum = TypeEnum.File
     Public Property _CheckedChildNodes As Boolean = False
     Public Property _PreviewUrl As String = String.Empty
 End Class

@@ -47,7 +47,7 @@ End Module
 Public Class GenerateRandomString
     Private Shared ReadOnly Generator As New Random()
 
-    Public Shared Function RandomString10Chart(Length As Integer) As String
+    Public Shared Function RandomString(Length As Integer) As String
         Const Chars As String = "abcdefghijklmnopqrstuvwxyz0123456789"
         Return New String(Enumerable.Range(0, Length).Select(Function(i) Chars(Generator.Next(Chars.Length))).ToArray())
     End Function

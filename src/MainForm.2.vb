@@ -158,8 +158,8 @@ Partial Public Class MainForm
     ''' Refreshes the folders a task changed: the given nodes, or for DELETE the folders that held
     ''' them, then Target when one is given.
     ''' </summary>
-    Private Async Function RefreshAfterTaskFire2(Task As tSK, Nodes As List(Of CustomsItemNode), Target As CustomsItemNode) As Task
-        Dim Folders = If(Task = tSK.DELETE, Nodes.Select(Function(N) DirectCast(If(N.ParentNode, N), CustomsItemNode)), Nodes).Distinct().ToList()
+    Private Async Function RefreshAfterTaskFire(Task As TaskKind, Nodes As List(Of CustomsItemNode), Target As CustomsItemNode) As Task
+        Dim Folders = If(Task = TaskKind.DELETE, Nodes.Select(Function(N) DirectCast(If(N.ParentNode, N), CustomsItemNode)), Nodes).Distinct().ToList()
         If Target IsNot Nothing AndAlso Not Folders.Contains(Target) Then Folders.Add(Target)
         For Each Folder In Folders
             Await RefreshAfterTaskFire(Folder, False)
@@ -205,7 +205,7 @@ Public Class ItemProperties
             Return Node._Path
         End Get
     End Property
-    Public ReadOnly Property Type As CustomsItemNode.TyPeEnum
+    Public ReadOnly Property Type As CustomsItemNode.TypeEnum
         Get
             Return Node._FileOrFolder
         End Get
@@ -239,7 +239,7 @@ Public Class Pageing
     Public Property Root As CustomsItemNode
 End Class
 
-Public Enum tSK
+Public Enum TaskKind
     CREATE
     DELETE
     RENAME

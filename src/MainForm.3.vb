@@ -18,7 +18,7 @@ Imports ExportToCloud
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Public Function MaKeSingleNode(itm As YandexDiskSDK.JSON.JSON_Item) As CustomsItemNode
+    Public Function MakeSingleNode(itm As YandexDiskSDK.JSON.JSON_Item) As CustomsItemNode
         Dim nd As New CustomsItemNode With {
             .Text = itm.Name,
             ._Name = itm.Name,
@@ -28,7 +28,7 @@ Partial Public Class MainForm
             ._ModifiedDate = itm.ModifiedDate,
             ._CreatedDate = itm.CreatedDate,
             ._Parent = Path.GetDirectoryName(itm.Path).Replace("\", "/"),
-            ._FileOrFolder = CType(If(itm.fileORfolder = 0, 1, 0), CustomsItemNode.TyPeEnum),
+            ._FileOrFolder = CType(If(itm.fileORfolder = 0, 1, 0), CustomsItemNode.TypeEnum),
             .ImageIndex = If(itm.fileORfolder = 0, 1, 0),
             ._Shared = itm.IsShared,
             ._SharesID = itm.public_key,
@@ -88,7 +88,7 @@ Partial Public Class MainForm
     Private Sub MB_Refresh_Click(sender As Object, e As EventArgs) Handles MB_Refresh.Click
         ' Only directory and root nodes are refreshed, and a click on a file does nothing.
         Dim _sel = CType(TreeListView1.SelectedItems(0), CustomsItemNode)
-        If (_sel._FileOrFolder = CustomsItemNode.TyPeEnum.Directory) OrElse (_sel._FileOrFolder = CustomsItemNode.TyPeEnum.Root) Then
+        If (_sel._FileOrFolder = CustomsItemNode.TypeEnum.Directory) OrElse (_sel._FileOrFolder = CustomsItemNode.TypeEnum.Root) Then
             RefreshAfterTaskFire(_sel, False)
         End If
     End Sub
@@ -172,13 +172,13 @@ Partial Public Class MainForm
     End Sub
 
     Public Function FlattenTree(tv As TreeListView) As IEnumerable(Of CustomsItemNode)
-        Return FlattenTree2(tv.Nodes)
+        Return FlattenTree(tv.Nodes)
     End Function
 
-    Public Function FlattenTree2(coll As WinControls.ListView.Collections.TreeListNodeCollection) As IEnumerable(Of CustomsItemNode)
+    Public Function FlattenTree(coll As WinControls.ListView.Collections.TreeListNodeCollection) As IEnumerable(Of CustomsItemNode)
         ' Yields every node of this level first, then each node's subtree in turn. It is lazy, so
         ' each enumeration walks the tree again.
-        Return coll.Cast(Of CustomsItemNode)().Concat(coll.Cast(Of CustomsItemNode)().SelectMany(Function(x) FlattenTree2(x.Nodes)))
+        Return coll.Cast(Of CustomsItemNode)().Concat(coll.Cast(Of CustomsItemNode)().SelectMany(Function(x) FlattenTree(x.Nodes)))
     End Function
 
     ''' <summary>

@@ -53,7 +53,7 @@ Partial Public Class MainForm
                     ._ID = CStr(0),
                     ._Size_Int = UserInfo.used_space,
                     ._Size_Str = FuncCore.ConvSize(UserInfo.used_space),
-                    ._FileOrFolder = CustomsItemNode.TyPeEnum.Root}
+                    ._FileOrFolder = CustomsItemNode.TypeEnum.Root}
                 TreeListView1.Nodes.Add(GrandRoot)
                 GrandRoot.ImageIndex = 1
                 Await Get_FoldersFiles(GrandRoot, ReadOnlySettings.opt.LimitResults, 0)
@@ -87,7 +87,7 @@ Partial Public Class MainForm
     Private Async Sub RefreshNodeOrParent(Node As CustomsItemNode)
         ' Files refresh the folder that contains them. Folders and the root refresh
         ' themselves.
-        Await RefreshAfterTaskFire(DirectCast(If(Node._FileOrFolder = CustomsItemNode.TyPeEnum.Directory OrElse Node._FileOrFolder = CustomsItemNode.TyPeEnum.Root, Node, Node.ParentNode), CustomsItemNode), False)
+        Await RefreshAfterTaskFire(DirectCast(If(Node._FileOrFolder = CustomsItemNode.TypeEnum.Directory OrElse Node._FileOrFolder = CustomsItemNode.TypeEnum.Root, Node, Node.ParentNode), CustomsItemNode), False)
     End Sub
 
     Private Async Sub RefreshAfterCopy(Node As CustomsItemNode)
@@ -125,10 +125,10 @@ Partial Public Class MainForm
             L_FoldersCount.Text = CStr(Result.FoldersCount)
             L_FileCount.Text = CStr(Result.FilesCount)
             For Each Entry In Result.Entries.items
-                Dim Node As CustomsItemNode = MaKeSingleNode(Entry)
+                Dim Node As CustomsItemNode = MakeSingleNode(Entry)
                 Root.Nodes.Add(Node)
                 ' The image index is the node type's enum value, so the image list order must
-                ' follow TyPeEnum.
+                ' follow TypeEnum.
                 Node.ImageIndex = CInt(Node._FileOrFolder)
             Next
             If Result.HasMore Then
@@ -168,7 +168,7 @@ Partial Public Class MainForm
         L_FoldersCount.Text = CStr(CDbl(L_FoldersCount.Text) + Result.FoldersCount)
         L_FileCount.Text = CStr(CDbl(L_FileCount.Text) + Result.FilesCount)
         For Each Entry In Result.Entries.items
-            Dim Node As CustomsItemNode = MaKeSingleNode(Entry)
+            Dim Node As CustomsItemNode = MakeSingleNode(Entry)
             Paging.Root.Nodes.Add(Node)
             Node.ImageIndex = CInt(Node._FileOrFolder)
         Next
@@ -190,7 +190,7 @@ Partial Public Class MainForm
             Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
             ' Only folders with no loaded children are fetched. Folders that are already
             ' filled, and the root, are left as they are.
-            If SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Directory AndAlso SelectedNode.Nodes.Count <= 0 Then
+            If SelectedNode._FileOrFolder = CustomsItemNode.TypeEnum.Directory AndAlso SelectedNode.Nodes.Count <= 0 Then
                 ProgressIndicator1.Start()
                 SelectedNode.Nodes.Clear()
                 ' The Load More tag may still point at another folder's paging. It is switched
@@ -216,14 +216,14 @@ Partial Public Class MainForm
         Dim NewFolderDialog As New _CreateNewFolder()
         With NewFolderDialog
             ' Pre-fills a random 6-character name, which the user can change.
-            .T_NewFolderName.Text = GenerateRandomString.RandomString10Chart(6)
+            .T_NewFolderName.Text = GenerateRandomString.RandomString(6)
         End With
         If NewFolderDialog.ShowDialog() = DialogResult.OK Then
             ProgressIndicator1.Start()
             Try
                 Await ydx.CreateNewFolder(SelectedNode._Path, NewFolderDialog.T_NewFolderName.Text)
                 L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Create, String.Format("Folder <{0}> Created", NewFolderDialog.T_NewFolderName.Text), Nothing)
-                Await RefreshAfterTaskFire2(tSK.CREATE, New List(Of CustomsItemNode) From {SelectedNode}, Nothing)
+                Await RefreshAfterTaskFire(TaskKind.CREATE, New List(Of CustomsItemNode) From {SelectedNode}, Nothing)
             Catch ex As YandexException
                 ThrowError(ex.Message)
             End Try
@@ -243,7 +243,7 @@ Partial Public Class MainForm
             ProgressIndicator1.Stop()
             ' Runs outside the try, so the tree reloads whether or not the trash call
             ' succeeded.
-            Await RefreshAfterTaskFire2(tSK.DELETE, New List(Of CustomsItemNode) From {SelectedNode}, Nothing)
+            Await RefreshAfterTaskFire(TaskKind.DELETE, New List(Of CustomsItemNode) From {SelectedNode}, Nothing)
         End If
     End Sub
 
@@ -264,7 +264,7 @@ Partial Public Class MainForm
                 ThrowError(ex.Message)
             End Try
             ProgressIndicator1.Stop()
-            Await RefreshAfterTaskFire2(tSK.DELETE, CheckedNodes, Nothing)
+            Await RefreshAfterTaskFire(TaskKind.DELETE, CheckedNodes, Nothing)
         End If
     End Sub
 
@@ -274,10 +274,10 @@ Partial Public Class MainForm
         Dim RenameDialog As New _Rename()
         With RenameDialog
             .T_Ext.Text = Extension
-            .T_Ext.EnabledCalc = SelectedNode._FileOrFolder <> CustomsItemNode.TyPeEnum.Directory
+            .T_Ext.EnabledCalc = SelectedNode._FileOrFolder <> CustomsItemNode.TypeEnum.Directory
             ' Folders have no extension field, so their name is the last path segment. For
             ' example, "/a/b/" gives "b".
-            .T_FileName.Text = If(SelectedNode._FileOrFolder <> CustomsItemNode.TyPeEnum.Directory, Path.GetFileNameWithoutExtension(SelectedNode._Path), SelectedNode._Path.TrimEnd("/"c).Split("/"c).Last())
+            .T_FileName.Text = If(SelectedNode._FileOrFolder <> CustomsItemNode.TypeEnum.Directory, Path.GetFileNameWithoutExtension(SelectedNode._Path), SelectedNode._Path.TrimEnd("/"c).Split("/"c).Last())
         End With
         If RenameDialog.ShowDialog() = DialogResult.OK Then
             ProgressIndicator1.Start()
@@ -287,8 +287,8 @@ Partial Public Class MainForm
                 If Await ydx.RenameFileFolder(SelectedNode._Path, RenameDialog.T_FileName.Text & RenameDialog.T_Ext.Text) Then
                     L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.Rename, String.Format("{0} <{1}> Successully Renamed to: <{2}>", SelectedNode._FileOrFolder, SelectedNode._Path, RenameDialog.T_FileName.Text), Nothing)
                     ' The root has no parent, so it refreshes itself.
-                    Dim ParentNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
-                    Await RefreshAfterTaskFire2(tSK.RENAME, New List(Of CustomsItemNode) From {ParentNode}, Nothing)
+                    Dim ParentNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TypeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
+                    Await RefreshAfterTaskFire(TaskKind.RENAME, New List(Of CustomsItemNode) From {ParentNode}, Nothing)
                 End If
             Catch ex As YandexException
                 ThrowError(ex.Message)
@@ -337,7 +337,7 @@ Partial Public Class MainForm
                 ThrowError(ex.Message)
             End Try
             ProgressIndicator1.Stop()
-            Dim Target = FlattenTree(TreeListView1).FirstOrDefault(Function(N) N._Path = TargetPath AndAlso N._FileOrFolder <> CustomsItemNode.TyPeEnum.File)
+            Dim Target = FlattenTree(TreeListView1).FirstOrDefault(Function(N) N._Path = TargetPath AndAlso N._FileOrFolder <> CustomsItemNode.TypeEnum.File)
             If Move Then
                 For Each Source In Nodes.Select(Function(N) DirectCast(N.ParentNode, CustomsItemNode)).Distinct().Where(Function(N) N IsNot Target).ToList()
                     RefreshAfterMove(Source)
@@ -361,7 +361,7 @@ Partial Public Class MainForm
 
     ''' <summary>The folder itself, or the folder that holds a file.</summary>
     Friend Shared Function FolderOf(Node As CustomsItemNode) As CustomsItemNode
-        Return DirectCast(If(Node._FileOrFolder = CustomsItemNode.TyPeEnum.File, Node.ParentNode, Node), CustomsItemNode)
+        Return DirectCast(If(Node._FileOrFolder = CustomsItemNode.TypeEnum.File, Node.ParentNode, Node), CustomsItemNode)
     End Function
 
     ''' <summary>Uploads each local file into the folder TargetPath, showing progress in the upload panel; False when one fails or is cancelled.</summary>
@@ -522,7 +522,7 @@ Partial Public Class MainForm
         Dim SelectedNode As CustomsItemNode = DirectCast(TreeListView1.SelectedItems(0), CustomsItemNode)
         ' Uploads go into the selected folder, or into the folder that holds the selected
         ' file.
-        Dim TargetNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Directory OrElse SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
+        Dim TargetNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TypeEnum.Directory OrElse SelectedNode._FileOrFolder = CustomsItemNode.TypeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
         Using UrlsDialog As New _AddUrls()
             If UrlsDialog.ShowDialog() = DialogResult.OK AndAlso Not String.IsNullOrEmpty(UrlsDialog.T_UrlsLines.Text) Then
                 Dim Urls As List(Of String) = UrlsDialog.T_UrlsLines.Lines.Select(Function(Line) Line.Trim()).Where(Function(Line) Line <> String.Empty).ToList()
@@ -570,8 +570,8 @@ Partial Public Class MainForm
             ' refreshes the parent.
             If UrlsDialog.ShowDialog() = DialogResult.OK Then Exit Sub
         End Using
-        Dim ParentNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
-        Await RefreshAfterTaskFire2(tSK.RENAME, New List(Of CustomsItemNode) From {ParentNode}, Nothing)
+        Dim ParentNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TypeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
+        Await RefreshAfterTaskFire(TaskKind.RENAME, New List(Of CustomsItemNode) From {ParentNode}, Nothing)
     End Sub
 
     Private Async Sub UnShareSelectedItem() Handles MB_UnShare.Click
@@ -580,8 +580,8 @@ Partial Public Class MainForm
         Try
             If Await ydx.Publish(SelectedNode._Path, False) Then
                 L_status.Text = FuncCore.Logging(LoggingTable.LoggingEnum.UnShare, String.Format("{0} <{1}> UnShared", SelectedNode._FileOrFolder.ToString(), SelectedNode._Path), Nothing)
-                Dim ParentNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
-                Await RefreshAfterTaskFire2(tSK.UNSHARE, New List(Of CustomsItemNode) From {ParentNode}, Nothing)
+                Dim ParentNode As CustomsItemNode = DirectCast(If(SelectedNode._FileOrFolder = CustomsItemNode.TypeEnum.Root, SelectedNode, SelectedNode.ParentNode), CustomsItemNode)
+                Await RefreshAfterTaskFire(TaskKind.UNSHARE, New List(Of CustomsItemNode) From {ParentNode}, Nothing)
             End If
         Catch ex As YandexException
             ThrowError(ex.Message)
@@ -627,9 +627,9 @@ Partial Public Class MainForm
         MB_Delete.Enabled = Not SelectedNode.IsRootNode
         MB_Move.Enabled = Not SelectedNode.IsRootNode
         MB_Rename.Enabled = Not SelectedNode.IsRootNode
-        MB_CreateNewFolder.Enabled = SelectedNode.IsRootNode OrElse SelectedNode._FileOrFolder = CustomsItemNode.TyPeEnum.Directory
+        MB_CreateNewFolder.Enabled = SelectedNode.IsRootNode OrElse SelectedNode._FileOrFolder = CustomsItemNode.TypeEnum.Directory
         MB_UploadFolder.Enabled = Not SelectedNode.IsRootNode
-        MB_Refresh.Enabled = SelectedNode._FileOrFolder <> CustomsItemNode.TyPeEnum.File
+        MB_Refresh.Enabled = SelectedNode._FileOrFolder <> CustomsItemNode.TypeEnum.File
         MB_SharePublic.Visible = Not SelectedNode._Shared
         MB_UnShare.Visible = SelectedNode._Shared
     End Sub

@@ -30,19 +30,19 @@ Partial Public Class _AddUrls
             Dim Lines As New List(Of String)
             For Each Line In T_UrlsLines.Lines
                 If Line.Trim() <> String.Empty Then
-                    Dim Finamee As String = LineFilename(Line)
+                    Dim FileName As String = LineFilename(Line)
                     ' Cutting the star and file name out of the line leaves the bare link sent for
                     ' shortening.
-                    Dim Lin As String = Line.Replace($"*{Finamee}", "")
+                    Dim Link As String = Line.Replace($"*{FileName}", "")
 
                     ' Each await finishes before the next line starts, so links are shortened one
                     ' at a time and Lines keeps the input order.
-                    Dim GetShortent As String = Await POST_Create_ShortLink(Lin)
+                    Dim ShortLink As String = Await POST_Create_ShortLink(Link)
 
                     If LineHaveFileName(Line) Then
-                        Line = $"{GetShortent}*{Finamee}"
+                        Line = $"{ShortLink}*{FileName}"
                     Else
-                        Line = $"{GetShortent}"
+                        Line = ShortLink
                     End If
 
                     Lines.Add(Line)
@@ -87,7 +87,7 @@ Partial Public Class _AddUrls
 
         Dim req = CType(HttpWebRequest.Create(URL2), HttpWebRequest)
 
-        req.Method = "PoST"
+        req.Method = "POST"
         req.ContentType = "application/x-www-form-urlencoded"
         ' ContentLength must equal the number of bytes written to the request stream below, or the
         ' request fails.

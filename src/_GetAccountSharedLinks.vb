@@ -56,7 +56,7 @@ Public Class _GetAccountSharedLinks
         sfd.SupportMultiDottedExtensions = False
         sfd.DefaultExt = ".xlsx"
         If sfd.ShowDialog = Windows.Forms.DialogResult.OK AndAlso Not String.IsNullOrEmpty(sfd.FileName) Then
-            Dim Dr As List(Of String()) = DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(R0W) New String() {R0W.Cells("Col_Name").Value, R0W.Cells("Col_Type").Value, R0W.Cells("Col_Url").Value}).ToList()
+            Dim Dr As List(Of String()) = DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(Row) New String() {Row.Cells("Col_Name").Value, Row.Cells("Col_Type").Value, Row.Cells("Col_Url").Value}).ToList()
             File.Delete(sfd.FileName)
             Dim existingFile As New FileInfo(sfd.FileName)
             Using pck As ExcelPackage = New ExcelPackage(existingFile)

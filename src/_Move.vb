@@ -18,7 +18,7 @@ Partial Public Class _Move
 
 
 #Region "      MakeSingleNode"
-    Public Function MaKeSingleNode(ByVal itm As JSON_Item) As VistaNode
+    Public Function MakeSingleNode(ByVal itm As JSON_Item) As VistaNode
         Dim NewNode As New VistaNode
         NewNode.Text = itm.Name
         ' The Tag holds the remote path, which a click reads back as the folder to open.
@@ -91,7 +91,7 @@ Partial Public Class _Move
 
             Dim jsonfilesandfolders As JSONFilesandFolders = Await MainForm.ydx.ListAllFilesAndFolders(RootNode.Tag, Fields.items__grouping, 0, 0, True, Nothing, Sort.[_name])
             For Each fi In jsonfilesandfolders.FoldersList
-                Dim nodo = MaKeSingleNode(fi)
+                Dim nodo = MakeSingleNode(fi)
                 RootNode.Nodes.Add(nodo)
                 nodo.ImageIndex = 1
 

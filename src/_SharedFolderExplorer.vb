@@ -21,8 +21,8 @@ Partial Public Class _SharedFolderExplorer
             L_OwnerName.Text = publicFolder.owner.display_name
             L_FoldersCount.Text = publicFolder.FoldersCount
             L_FilesCount.Text = publicFolder.FilesCount
-            For Each fff In publicFolder.Entries.items
-                Dim r As DataGridViewRowEX = MaKeSingleRow(fff)
+            For Each itm In publicFolder.Entries.items
+                Dim r As DataGridViewRowEX = MakeSingleRow(itm)
                 DataGridView1.Rows.Add(r)
                 ' Each row's folder listing is awaited before the next row is added, so rows load
                 ' one at a time.
@@ -41,9 +41,9 @@ Partial Public Class _SharedFolderExplorer
     ''' Recursively Gets Folder Data in a DataGridViewRowEX 
     ''' </summary>
     ''' <param name="RootNode"></param>
-    ''' <param name="_LOop"></param>
+    ''' <param name="_Loop"></param>
     ''' <returns></returns>
-    Friend Async Function Get_Folders(RootNode As DataGridViewRowEX, _LOop As Boolean) As Task
+    Friend Async Function Get_Folders(RootNode As DataGridViewRowEX, _Loop As Boolean) As Task
         ' The row path, relative to the shared folder, picks which folder of the link is listed.
         Dim TreeArrayList As JSON.JSON_TreeArray(Of JSON.JSON_Item) = (Await MainForm.ydx.ListPublicLink(T_sharedfolderurl.TextboxText, RootNode._Path, YandexDiskSDK.utilitiez.Sort._name, 0, 0, True, "S")).Entries
         ' A Nothing listing adds no rows, but the grid is still refreshed and its selection
@@ -51,11 +51,11 @@ Partial Public Class _SharedFolderExplorer
         If Not TreeArrayList Is Nothing Then
             For Each itm As JSON.JSON_Item In TreeArrayList.Where(Function(c) c.fileORfolder <> YandexDiskSDK.JSON.fileORfolder.oth)
                 ' The row's constructor sets its cell values and images.
-                Dim ItemNode As DataGridViewRowEX = Me.MaKeSingleRow(itm)
+                Dim ItemNode As DataGridViewRowEX = Me.MakeSingleRow(itm)
                 Me.DataGridView1.Rows.Add(ItemNode)
-                ' With _LOop True, every dir item is listed in turn, its rows following it before
+                ' With _Loop True, every dir item is listed in turn, its rows following it before
                 ' the next item; a failed listing reaches the caller's catch.
-                If _LOop Then
+                If _Loop Then
                     If itm.fileORfolder = YandexDiskSDK.JSON.fileORfolder.dir Then
                         Await Get_Folders(ItemNode, True)
                     End If
@@ -70,30 +70,30 @@ Partial Public Class _SharedFolderExplorer
     ''' </summary>
     ''' <param name="itm"></param>
     ''' <returns></returns>
-    Public Function MaKeSingleRow(itm As JSON.JSON_Item) As DataGridViewRowEX
+    Public Function MakeSingleRow(itm As JSON.JSON_Item) As DataGridViewRowEX
         ' Size is converted to Double for display. The path and direct url are kept on the row for
         ' later listing and download.
         Dim SingleNode As New DataGridViewRowEX(itm.Name, itm.fileORfolder.ToString(), ISisFunctions.Bytes_To_KbMbGb.SetBytes(CDbl(itm.Size)), itm.Path, itm.FileDirectUrl)
         Return SingleNode
     End Function
-    Public Async Function StartUpload(R0W As DataGridViewRowEX, outPutDir As String) As Task
+    Public Async Function StartUpload(Row As DataGridViewRowEX, outPutDir As String) As Task
         Dim _ReportStatus As New Progress(Of YandexDiskSDK.ReportStatus)(
       Sub(ReportClass)
           ' Progress(Of T) runs this callback on the context it was created on, here the UI
           ' thread, so cells can be set directly.
-          R0W.Cells("Col_Prog").Value = CInt(ReportClass.ProgressPercentage)
+          Row.Cells("Col_Prog").Value = CInt(ReportClass.ProgressPercentage)
           ' With no TextStatus, the status shows the transferred and total sizes joined by "/".
-          R0W.Cells("Col_Status").Value = If(ReportClass.TextStatus Is Nothing, String.Format("{0}/{1}", ISisFunctions.Bytes_To_KbMbGb.SetBytes(ReportClass.BytesTransferred), ISisFunctions.Bytes_To_KbMbGb.SetBytes(ReportClass.TotalBytes)), ReportClass.TextStatus)
+          Row.Cells("Col_Status").Value = If(ReportClass.TextStatus Is Nothing, String.Format("{0}/{1}", ISisFunctions.Bytes_To_KbMbGb.SetBytes(ReportClass.BytesTransferred), ISisFunctions.Bytes_To_KbMbGb.SetBytes(ReportClass.TotalBytes)), ReportClass.TextStatus)
       End Sub)
         ' Only file rows download; folder and root rows do nothing here.
-        If R0W._Type = "file" Then
+        If Row._Type = "file" Then
             '=====================================================================================
             Try
-                Await MainForm.ydx.DownloadFile(R0W._DownloadUrl, outPutDir, R0W.Cells("Col_Name").Value.ToString, _ReportStatus, R0W._Token)
+                Await MainForm.ydx.DownloadFile(Row._DownloadUrl, outPutDir, Row.Cells("Col_Name").Value.ToString, _ReportStatus, Row._Token)
             Catch ex As OperationCanceledException
-                R0W.Cells("Col_Status").Value = "Cancelled"
+                Row.Cells("Col_Status").Value = "Cancelled"
             Catch ex As YandexDiskSDK.YandexException
-                R0W.Cells("Col_Status").Value = ex.Message
+                Row.Cells("Col_Status").Value = ex.Message
             End Try
             '=====================================================================================
         End If
@@ -195,7 +195,7 @@ Partial Public Class _SharedFolderExplorer
         End If
     End Sub
 
-    Private Async Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles MB_Download.Click
+    Private Async Sub MB_Download_Click(sender As Object, e As EventArgs) Handles MB_Download.Click
         Dim r As DataGridViewRowEX = DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex)
         Dim FBD As New VistaFolderBrowserDialog With {.Description = "Set saving directory",
                                                        .UseDescriptionForTitle = True, .ShowNewFolderButton = True}
@@ -210,7 +210,7 @@ Partial Public Class _SharedFolderExplorer
         Await StartUpload(r, B_OutputPath.Text)
     End Sub
 
-    Private Async Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles MB_Open.Click
+    Private Async Sub MB_Open_Click(sender As Object, e As EventArgs) Handles MB_Open.Click
         Dim r As DataGridViewRowEX = DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex)
         If r._Type = "dir" Or r._Type = "Root" Then
             DataGridView1.Rows.Clear()
