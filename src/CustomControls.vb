@@ -39,13 +39,13 @@ Public Class DataGridViewRowEX
         Me.Cells.Add(New DataGridViewCheckBoxCell() With {.Value = True})
 
         If type = "file" Then
-            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),
+            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = GetType(Byte()),
                                                          .Value = ImageToByteArray(My.Resources.document16)})
         ElseIf type = "dir" Then
-            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),
+            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = GetType(Byte()),
                                                          .Value = ImageToByteArray(My.Resources.folder16)})
         ElseIf Me._Type = "Root" Then
-            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),
+            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = GetType(Byte()),
                                                          .Value = ImageToByteArray(My.Resources.homepage_16)})
         End If
 
@@ -58,14 +58,14 @@ Public Class DataGridViewRowEX
         ' Folders and the root get blank images in the download and cancel cells, so no buttons
         ' show for them.
         If Me._Type = "dir" OrElse Me._Type = "Root" Then
-            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),
+            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = GetType(Byte()),
                                                          .Value = ImageToByteArray(My.Resources.EmptyPng)})
-            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),
+            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = GetType(Byte()),
                                                          .Value = ImageToByteArray(My.Resources.EmptyPng)})
         Else
-            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),
+            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = GetType(Byte()),
                                                          .Value = ImageToByteArray(My.Resources.downloading_16)})
-            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = System.Type.GetType("System.Byte[]"),
+            Me.Cells.Add(New DataGridViewImageCell With {.ValueType = GetType(Byte()),
                                                          .Value = ImageToByteArray(My.Resources.cancel_16)})
         End If
 
@@ -92,10 +92,10 @@ Public Class CloseBtn
         Me.Cursor = Cursors.Hand
         ' Clicking closes a modal dialog with a Cancel result.
         Me.DialogResult = DialogResult.Cancel
-        Me.FlatAppearance.BorderColor = Color.FromArgb(CType(CType(215, Byte), Integer), CType(CType(231, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.FlatAppearance.BorderColor = Color.FromArgb(215, 231, 253)
         Me.FlatAppearance.BorderSize = 0
-        Me.FlatAppearance.MouseDownBackColor = Color.FromArgb(CType(CType(207, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(15, Byte), Integer))
-        Me.FlatAppearance.MouseOverBackColor = Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(76, Byte), Integer), CType(CType(60, Byte), Integer))
+        Me.FlatAppearance.MouseDownBackColor = Color.FromArgb(207, 0, 15)
+        Me.FlatAppearance.MouseOverBackColor = Color.FromArgb(231, 76, 60)
         Me.FlatStyle = FlatStyle.Flat
         Me.Image = Image.FromStream(New IO.MemoryStream(Convert.FromBase64String("iVBORw0KGgoAAAANSUhEUgAAABAAAAAQCAYAAAAf8/9hAAAA5UlEQVQ4T2NkoBAwUqifAcUAg/77AuwsX+JP5upOxGaw+aQrBT//ci+4UKj4ASYPNwCkmY3ly36ggAHD//8LTubpJSIbYjb50gJGBsb4/wwMF3794XGEGQI3AGQ6A+P/frgmJENgmhFyjIUn83QmgPgoXsBU+H8BWBMjYwJM83+G/wtP5erB+RiBiGEIkj/QNWO4AKYWmyHYNJNkALaAxWoAPi9gMwRvIIKcDbGFMR5b7KC4AD0akf1MVDRCE9IBoJP0sQUYUkK6CExIDhgJCeQccFJm/poASyToyRlvUiY3U1GcGwGUgoYRSqeO8wAAAABJRU5ErkJggg==")))
         Me.Name = "Button_close"
@@ -145,7 +145,7 @@ Public Class DataGridViewProgressCell
         Dim progressVal = CType(percent / 100, Single)
         Dim baseBrush As Brush = New SolidBrush(cellStyle.BackColor)
         Dim progressBrush As Brush = New SolidBrush(cellStyle.ForeColor)
-        MyBase.Paint(g, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, (paintParts))
+        MyBase.Paint(g, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
         If progressVal > 0 Then ' Draw the progress bar 
             g.FillRectangle(New SolidBrush(Color.FromArgb(163, 189, 242)),
                             cellBounds.X + 2,

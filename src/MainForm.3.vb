@@ -28,8 +28,8 @@ Partial Public Class MainForm
             ._ModifiedDate = itm.ModifiedDate,
             ._CreatedDate = itm.CreatedDate,
             ._Parent = Path.GetDirectoryName(itm.Path).Replace("\", "/"),
-            ._FileOrFolder = CType(If(itm.fileORfolder = 0, 1, 0), CustomsItemNode.TypeEnum),
-            .ImageIndex = If(itm.fileORfolder = 0, 1, 0),
+            ._FileOrFolder = If(itm.fileORfolder = YandexDiskSDK.JSON.fileORfolder.dir, CustomsItemNode.TypeEnum.Directory, CustomsItemNode.TypeEnum.File),
+            .ImageIndex = If(itm.fileORfolder = YandexDiskSDK.JSON.fileORfolder.dir, 1, 0),
             ._Shared = itm.IsShared,
             ._SharesID = itm.public_key,
             ._SharesLink = itm.PublicUrl,
@@ -74,14 +74,12 @@ Partial Public Class MainForm
         ' Requires a selected item. Each click flips both the children's check state and the
         ' stored flag, so the next click reverses it.
         Dim _sel = CType(TreeListView1.SelectedItems(0), CustomsItemNode)
-        Dim False_ As Boolean = False
-        Dim True_ As Boolean = True
-        If _sel._CheckedChildNodes = False_ Then
-            _sel.CheckChildrenNodes = True_
+        If _sel._CheckedChildNodes = False Then
+            _sel.CheckChildrenNodes = True
             _sel._CheckedChildNodes = True
-        ElseIf _sel._CheckedChildNodes = True_ Then
-            _sel.CheckChildrenNodes = False_
-            _sel._CheckedChildNodes = False_
+        ElseIf _sel._CheckedChildNodes = True Then
+            _sel.CheckChildrenNodes = False
+            _sel._CheckedChildNodes = False
         End If
     End Sub
 
@@ -102,12 +100,8 @@ Partial Public Class MainForm
     Public ReadOnly Property ExpClnt As EClient
         Get
             Dim prog As New Progress(Of ReportStatus)(AddressOf ReportPercentChanged)
-
-            Dim t As IClient
             Dim _proxy = New ProxyConfig() With {.ProxyIP = ReadOnlySettings.Opt.ProxyIP, .ProxyPort = ReadOnlySettings.Opt.ProxyPort, .ProxyUsername = ReadOnlySettings.Opt.ProxyUsername, .ProxyPassword = ReadOnlySettings.Opt.ProxyPassword, .SetProxy = ReadOnlySettings.Opt.SetProxy}
-            t = New EClient(_proxy, TimeSpan.FromMinutes(ReadOnlySettings.Opt.DownloadingUploadingTimeout), False, prog)
-
-            Return DirectCast(t, EClient)
+            Return New EClient(_proxy, TimeSpan.FromMinutes(ReadOnlySettings.Opt.DownloadingUploadingTimeout), False, prog)
         End Get
     End Property
 #End Region
@@ -131,7 +125,7 @@ Partial Public Class MainForm
         If sfd.ShowDialog = DialogResult.OK AndAlso Not String.IsNullOrEmpty(sfd.FileName) Then
             ' One row per checked item with a single cell holding the name. Every checked item
             ' must be a CustomsItemNode.
-            Dim lst = TreeListView1.CheckedItems.Cast(Of Object)().Select(Function(x) CType(x, CustomsItemNode)).Select(Function(x) New String() {x._Name}).ToList()
+            Dim lst = TreeListView1.CheckedItems.Cast(Of CustomsItemNode)().Select(Function(x) New String() {x._Name}).ToList()
 
             File.Delete(sfd.FileName)
             Dim fl As New FileInfo(sfd.FileName)
@@ -143,12 +137,10 @@ Partial Public Class MainForm
             ' Reports how many rows were written, which is the number of checked items.
             L_status.Text = String.Format("{0} items successfully exported", lst.Count)
         End If
-        ProgressIndicator1.[Stop]()
+        ProgressIndicator1.Stop()
     End Sub
 
     Private Sub TxtToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles TxtToolStripMenuItem1.Click
-        Dim chngStr As String = ","
-
         Dim SV As New SaveFileDialog()
         SV.Title = "Save Text File"
         SV.Filter = "Text File (.txt) | *.txt"

@@ -31,7 +31,7 @@ Partial Public Class MainForm
                         .ProxyUsername = ReadOnlySettings.opt.ProxyUsername,
                         .ProxyPassword = ReadOnlySettings.opt.ProxyPassword,
                         .SetProxy = ReadOnlySettings.opt.SetProxy}}
-                ydx = New YClient(LoginDialog.T_AccessToken.Text, CType(0, utilitiez.DestinationType), cSettings)
+                ydx = New YClient(LoginDialog.T_AccessToken.Text, utilitiez.DestinationType.disk, cSettings)
                 Dim UserInfo As JSON_UserInfo = Await ydx.UserInfo()
                 L_UsageResult.Text = String.Format("Quota: {0}/{1} - ({2})", FuncCore.ConvSize(UserInfo.used_space), FuncCore.ConvSize(UserInfo.total_space), If(UserInfo.is_paid, "Paid", "Free"))
                 ' Stopped here because Get_FoldersFiles starts and stops the indicator itself.
@@ -50,7 +50,7 @@ Partial Public Class MainForm
                     .Text = "Home",
                     ._Name = "Home",
                     ._Path = "/",
-                    ._ID = CStr(0),
+                    ._ID = "0",
                     ._Size_Int = UserInfo.used_space,
                     ._Size_Str = FuncCore.ConvSize(UserInfo.used_space),
                     ._FileOrFolder = CustomsItemNode.TypeEnum.Root}
@@ -121,7 +121,7 @@ Partial Public Class MainForm
     Private Async Function Get_FoldersFiles(Root As CustomsItemNode, Limit As Integer, OffSet As Integer) As Task
         ProgressIndicator1.Start()
         Try
-            Dim Result As JSONFilesandFolders = Await ydx.ListAllFilesAndFolders(Root._Path, CType(2, utilitiez.Fields), Limit, OffSet, True, "S", CType(1, utilitiez.Sort))
+            Dim Result As JSONFilesandFolders = Await ydx.ListAllFilesAndFolders(Root._Path, utilitiez.Fields.items__grouping, Limit, OffSet, True, "S", utilitiez.Sort._path)
             L_FoldersCount.Text = CStr(Result.FoldersCount)
             L_FileCount.Text = CStr(Result.FilesCount)
             For Each Entry In Result.Entries.items
@@ -156,7 +156,7 @@ Partial Public Class MainForm
         ProgressIndicator1.Start()
         Dim Result As JSONFilesandFolders
         Try
-            Result = Await ydx.ListAllFilesAndFolders(Paging.Root._Path, CType(2, utilitiez.Fields), Paging.Limit, Paging.OffSet, True, "S", CType(1, utilitiez.Sort))
+            Result = Await ydx.ListAllFilesAndFolders(Paging.Root._Path, utilitiez.Fields.items__grouping, Paging.Limit, Paging.OffSet, True, "S", utilitiez.Sort._path)
         Catch ex As YandexException
             ' ThrowError stops the indicator; the button stays enabled for another try.
             ThrowError(ex.Message)
@@ -248,7 +248,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Async Sub DeleteCheckedItems() Handles DeleteAllCheckedItems.Click
-        Dim CheckedNodes As List(Of CustomsItemNode) = TreeListView1.CheckedItems.Cast(Of Object)().Select(Function(Item) DirectCast(Item, CustomsItemNode)).ToList()
+        Dim CheckedNodes As List(Of CustomsItemNode) = TreeListView1.CheckedItems.Cast(Of CustomsItemNode)().ToList()
         ' With nothing checked, no prompt is shown.
         If Not CheckedNodes.Any() Then Exit Sub
         If MessageBox.Show(String.Format("Are you sure about deleting [{0}] item/s. ?", CheckedNodes.Count), "Deleting", MessageBoxButtons.YesNo) = DialogResult.Yes Then

@@ -49,7 +49,7 @@ Partial Public Class _AddUrls
                 End If
             Next
             ' This replaces all the text in the box with the rebuilt lines.
-            T_UrlsLines.Text = $"{String.Join(vbNewLine, Lines)}"
+            T_UrlsLines.Text = String.Join(vbNewLine, Lines)
         End If
     End Sub
     Public Class JSONbitly
@@ -70,15 +70,11 @@ Partial Public Class _AddUrls
 
 
     Private Shared Async Function POST_Create_ShortLink(ByVal Link As String) As Task(Of String)
-        Dim BitlyApiKey As String = ""
-
-        BitlyApiKey = "YOUR_BITLY_ACCESS_TOKEN"
+        Dim BitlyApiKey As String = "YOUR_BITLY_ACCESS_TOKEN"
 
         ' SHORTENER_URL names the shortening service's address; the default is the public one.
         Dim URL2 = $"{If(Environment.GetEnvironmentVariable("SHORTENER_URL"), "https://api-ssl.bitly.com")}/v3/shorten?access_token={BitlyApiKey}&longUrl={Link}&format=txt"
-        Dim S As String
         Dim LinkR As String
-        Dim POSTRUL As String = ""
         Dim PostValues As String = ""
         Dim encoding As UTF8Encoding = New UTF8Encoding()
         Dim byte1 As Byte() = encoding.GetBytes(PostValues)
@@ -100,9 +96,7 @@ Partial Public Class _AddUrls
         Dim resp = CType(req.GetResponse(), HttpWebResponse)
         ' The whole response body is returned unparsed as the link.
         Using sw As New IO.StreamReader(resp.GetResponseStream())
-            S = sw.ReadToEnd()
-
-            LinkR = $"{S}"
+            LinkR = sw.ReadToEnd()
 
         End Using
 

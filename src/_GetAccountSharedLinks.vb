@@ -76,7 +76,6 @@ Public Class _GetAccountSharedLinks
         sfd.Filter = "Text File (.txt) | *.txt"
         sfd.Title = "Save Text File"
         sfd.AddExtension = True
-        Dim delimiterValue As String = ","
         If sfd.ShowDialog = DialogResult.OK AndAlso Not String.IsNullOrEmpty(sfd.FileName) Then
             Using GRAB As New System.IO.StreamWriter(sfd.FileName)
                 Dim Cnt As Integer = 0

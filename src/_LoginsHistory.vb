@@ -7,16 +7,12 @@ Public Class _LoginsHistory
     Private Sub _LoginsHistory_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = My.Forms.MainForm.Icon
         Dim ObjDrag As New DragControl()
-        Dim IsaveFrmDrag As DragControl
-        Dim IsaveLabelDrag As DragControl
 
         ObjDrag.TargetControl = Me.P_TITLE
         ObjDrag.MaximiseOnDoubleClick = False
-        IsaveFrmDrag = ObjDrag
         ObjDrag = New DragControl()
         ObjDrag.TargetControl = Me.L_apptitle
         ObjDrag.MaximiseOnDoubleClick = False
-        IsaveLabelDrag = ObjDrag
 
         Dim LL = ReadOnlySettings.CLoginAPI.Select.Collection.Yandex()
 
@@ -37,9 +33,8 @@ Public Class _LoginsHistory
     End Sub
 
     Private Sub DataGridView1_CellMouseMove(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseMove
-        ' Index 4 is Col_ok, the fifth column added, so the hand cursor shows only over the
-        ' clickable OK image.
-        If DataGridView1.Columns(e.ColumnIndex).Index = 4 Then
+        ' The hand cursor shows only over the clickable OK image.
+        If DataGridView1.Columns(e.ColumnIndex) Is Col_ok Then
             Me.DataGridView1.Cursor = Cursors.Hand
         Else
             Me.DataGridView1.Cursor = Cursors.Default
@@ -74,10 +69,9 @@ Public Class _LoginsHistory
     Private Sub DataGridView1_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDown
         If Me.DataGridView1.Rows.Count <= 0 Then Exit Sub
         If e.Button = MouseButtons.Right Then
-            Dim indx As Integer = e.RowIndex
             If Not (e.RowIndex = -1) Then
                 DataGridView1.ClearSelection()
-                Me.DataGridView1.Rows(indx).Selected = True
+                Me.DataGridView1.Rows(e.RowIndex).Selected = True
                 Me.DataGridView1.ContextMenuStrip = MbContextMenuStrip1
             End If
         End If

@@ -6,9 +6,8 @@ Imports DeQmaTechThemeBase.Form
 
 Partial Public Class _RemoteUploadStatus
     Private Sub DataGridView1_CellMouseMove(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseMove
-        ' Indexes 3 and 4 are Col_RefreshStatus and Col_Clear, from the designer's column order;
-        ' reordering columns changes which cells show the hand.
-        If Not DataGridView1.Columns(e.ColumnIndex).Index = 3 AndAlso Not DataGridView1.Columns(e.ColumnIndex).Index = 4 Then
+        ' Only Col_RefreshStatus and Col_Clear show the hand.
+        If DataGridView1.Columns(e.ColumnIndex) IsNot Col_RefreshStatus AndAlso DataGridView1.Columns(e.ColumnIndex) IsNot Col_Clear Then
             DataGridView1.Cursor = Cursors.Default
         Else
             DataGridView1.Cursor = Cursors.Hand

@@ -13,8 +13,7 @@ Partial Public Class _SharedFolderExplorer
         ProgressIndicator1.Start()
         Try
 
-            Dim a = Await MainForm.ydx.ListPublicLink(T_sharedfolderurl.Text, _Path, 1, 300, 0, True, "S")
-            Dim publicFolder As YandexDiskSDK.JSON.JSONFilesandFolders = a
+            Dim publicFolder As YandexDiskSDK.JSON.JSONFilesandFolders = Await MainForm.ydx.ListPublicLink(T_sharedfolderurl.Text, _Path, YandexDiskSDK.utilitiez.Sort._path, 300, 0, True, "S")
             ' As in Get_Folders, a Nothing listing adds no rows.
             If publicFolder Is Nothing OrElse publicFolder.Entries Is Nothing Then Exit Try
             L_PublicFolderName.Text = publicFolder.RootName
@@ -144,9 +143,8 @@ Partial Public Class _SharedFolderExplorer
     End Sub
 
     Private Sub DataGridView1_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseMove
-        ' Indices 7 and 8 are Col_Start and Col_Cancel in the designer column order; reordering
-        ' the columns changes which cells show the hand cursor.
-        If Me.DataGridView1.Columns(e.ColumnIndex).Index = 7 OrElse Me.DataGridView1.Columns(e.ColumnIndex).Index = 8 Then
+        ' Only Col_Start and Col_Cancel show the hand cursor.
+        If Me.DataGridView1.Columns(e.ColumnIndex) Is Col_Start OrElse Me.DataGridView1.Columns(e.ColumnIndex) Is Col_Cancel Then
             Me.DataGridView1.Cursor = Cursors.Hand
         Else
             Me.DataGridView1.Cursor = Cursors.Default
