@@ -22,14 +22,8 @@ Module Core
     Dim selected24 As Image = Image.FromStream(New IO.MemoryStream(Convert.FromBase64String("iVBORw0KGgoAAAANSUhEUgAAABgAAAAYCAYAAADgdz34AAAAAXNSR0IArs4c6QAAAARnQU1BAACxjwv8YQUAAAAJcEhZcwAADsMAAA7DAcdvqGQAAAIdSURBVEhLpVVLLwRBEN6bxwEXwb/w+AEuErtjxcHj6iQSEhEO4nF2E2FnehdBQkLEcxHCzFpCLDYuDkTC2ZGDiEd2WtV0e+xsbWaGL/mSyVTVV9XV3dU+JzTER4vqYqxZ0dmQomshQTaE/2r0iULp5h1BI1QZMNh2wNDeFINxisKmbfl1ViHDnNF0OpIHFc5ApSYlShEKSUGi6er4bK6UoVG7GykDxyQl4oYBnZ3VG1MlUi4dwc2J/ICunVOBXohJsAtS9ge4RCrgj5yUsgJ1B6zKbc97k2u8/zJK2r6Ie5K28XgSKEc7uy9WuMkFZu8SpM83dbZpieNZhurfSScbe5Kr3wkQDklerXui7IdbCGNWhm+PXSfxG2qTz7qhhLE9scjHbw5JXj89SHmBbElgLwYggabaDfWxCH/+eJXh7oDts+vgWCETBGNh/vj2IkOdgS3rOl9O07AoEtAtaj2Z48NXeyR/twjF1ZujjHikaJHHTZ6/vxDKABQPwZ5Qfki41Y2ejmnf5YZQBjiJA8UxReClIBwy2Hm2xD9SKW6appM4VK9FLXEEzn5YhatR0Xa6wDsgEWX7ojW+99RyKS8Ahkm7418J1Uek7A9wxOKopQK8EDX8O2M5UjYdSlwt/V8SLQHixVKOBj57+DaIZ5ASyST6Ylscn8zfwHmOJ8Hx0dfZuqdH3w5YcgFORVjVIFQ6jrS+4RKhTbplgc/3CWOz5jZQaMVDAAAAAElFTkSuQmCC")))
     Dim selected32 As Image = Image.FromStream(New IO.MemoryStream(Convert.FromBase64String("iVBORw0KGgoAAAANSUhEUgAAACAAAAAgCAYAAABzenr0AAAAAXNSR0IArs4c6QAAAARnQU1BAACxjwv8YQUAAAAJcEhZcwAADsMAAA7DAcdvqGQAAALNSURBVFhHtVdLaxNRFM7W184H+jN8Ll2VzkxiUCiIdu/CCi7cqK124UaQgpLMTKJdCIJLFwqWZiZJqVVBEY01VpEuGqtFkUiqRmibXs+5c0KgOZm5Mx0/+CDMOff7Tu5rziTCon8it1d3LV13zfOGY11Eer+zGsYoLV4cc+/s0R3riuGYVcO1hB+hmFnM1R7f2kXDo+NoObsdREfhX/7aaBRIGIOFoAbJhYNRyh4Bkc+seBiChuaYh0hWDXrBOg3T/ZcVjECYiaZRzJ4ieX9ojj0I5uuc0KaImkFF4LTDJvrDCsRA1O65HOmZ8R26Yy5yA+MkFLGQepjfSrYdQHB0Y7IKj5fy4szz+yLJxHoRTwfZevDOubnMJftxcPquWGo2BOLVj5o4Ub7N5jFs9E1au8ke/r1jjTBJgcx9fCLN23hb/6JcBNyml8leFvCOSwrihZcPxDqZt6FchGNVpHm6kNnHJigyMzcVrQg4lnIZtKJtsAkhGL2IrJbQXfscGyTefF8SC7/rcrP5cXW9RdYdYBHpUo7VlXTMswnY/ZfYIBAHr7TWSC4axqpFVhuJ3v4FFHOiubZCUtFwfbbAaiO9AgKW4FplQlTqi+LT8ndfrra6l+Dpt3mRKtqsriQuQRyb8N78C7LsAM191x+JmxBvQTaoyOjmdAwRUS+ikdePyLIDJXMgrP8baY4wXHOYSwqi/WGabD3MKJoj5QZsA6cCHoR+GQ1MjYvqzyVp7nydUzYHNrqaVpiFq0yiEvGVzD3vTXOYbDvom7yxDYK17uR42bMhQSRd+/D/bsmSJesA2fHAxlE2kIzApgiasM9Oko0/sAjZSnNCEYhayuZt6IXcQfyo4ARDspZyM/tJNhy8TzO4I6J8msFRw7EDz8a2kFx0pMr5ndjDYRvluz8wBjl4yeAYGh4v8N2RLFj9UNAQmNHnuTWEzzBGaYpIJP4BFOiXvQxpnFEAAAAASUVORK5CYII=")))
 
-    ''' <summary>
-    ''' This one list is shared. LstImg points to this same instance, so anything added through
-    ''' either name shows up in both.
-    ''' </summary>
-    Public image_List As New ImageList
-
     Public Property CostmFont As Font
-    Public Property LstImg As ImageList
+    Public Property LstImg As New ImageList
 
     ''' <summary>
     ''' Always completes with True. An invalid font size or any other exception is rethrown to the
@@ -39,7 +33,6 @@ Module Core
     Friend Async Function Post_Opation(fontsSze As Integer, fontsNam As String) As Task(Of Boolean)
         ' The work runs on a thread-pool thread, not on the caller's thread.
         Return Await Task(Of Boolean).Run(Function()
-                                              LstImg = image_List
                                               ' ColorDepth and ImageSize are set before any Add
                                               ' because changing either one on an ImageList
                                               ' discards the images it already holds.

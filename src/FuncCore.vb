@@ -8,10 +8,6 @@ Public Module FuncCore
         Return FontFamily.Families.Select(Function(f) f.Name).ToArray()
     End Function
 
-    Public Function ConvSize(Size As String) As String
-        Return MainForm.ConvSize(Size)
-    End Function
-
     ''' <summary>Writes an entry to the log and returns its description.</summary>
     Public Function Logging(Task As LoggingTable.LoggingEnum, Description As String, Note As String) As String
         Using db As New LiteDatabase(Application.StartupPath & "\Settings\Log.db")

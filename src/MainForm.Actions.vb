@@ -33,7 +33,7 @@ Partial Public Class MainForm
                         .SetProxy = ReadOnlySettings.opt.SetProxy}}
                 ydx = New YClient(LoginDialog.T_AccessToken.Text, utilitiez.DestinationType.disk, cSettings)
                 Dim UserInfo As JSON_UserInfo = Await ydx.UserInfo()
-                L_UsageResult.Text = String.Format("Quota: {0}/{1} - ({2})", FuncCore.ConvSize(UserInfo.used_space), FuncCore.ConvSize(UserInfo.total_space), If(UserInfo.is_paid, "Paid", "Free"))
+                L_UsageResult.Text = String.Format("Quota: {0}/{1} - ({2})", ConvSize(UserInfo.used_space), ConvSize(UserInfo.total_space), If(UserInfo.is_paid, "Paid", "Free"))
                 ' Stopped here because Get_FoldersFiles starts and stops the indicator itself.
                 ProgressIndicator1.Stop()
                 Dim LoginNode = LoginDialog.LoginNode
@@ -52,7 +52,7 @@ Partial Public Class MainForm
                     ._Path = "/",
                     ._ID = "0",
                     ._Size_Int = UserInfo.used_space,
-                    ._Size_Str = FuncCore.ConvSize(UserInfo.used_space),
+                    ._Size_Str = ConvSize(UserInfo.used_space),
                     ._FileOrFolder = CustomsItemNode.TypeEnum.Root}
                 TreeListView1.Nodes.Add(GrandRoot)
                 GrandRoot.ImageIndex = 1
@@ -647,9 +647,9 @@ Partial Public Class MainForm
         SummaryDialog.ListViewEmbeddedControls1.Items(2).SubItems(1).Text = UserInfo.user.login
         ' Row 3 shows a usage bar built from used and total space in place of text.
         SummaryDialog.ListViewEmbeddedControls1.AddEmbeddedControl(SummaryDialog.CreateSegmentProgressBar(UserInfo.used_space, UserInfo.total_space, False), 1, 3)
-        SummaryDialog.ListViewEmbeddedControls1.Items(4).SubItems(1).Text = FuncCore.ConvSize(UserInfo.used_space)
-        SummaryDialog.ListViewEmbeddedControls1.Items(5).SubItems(1).Text = FuncCore.ConvSize(UserInfo.total_space)
-        SummaryDialog.ListViewEmbeddedControls1.Items(6).SubItems(1).Text = FuncCore.ConvSize(UserInfo.trash_size)
+        SummaryDialog.ListViewEmbeddedControls1.Items(4).SubItems(1).Text = ConvSize(UserInfo.used_space)
+        SummaryDialog.ListViewEmbeddedControls1.Items(5).SubItems(1).Text = ConvSize(UserInfo.total_space)
+        SummaryDialog.ListViewEmbeddedControls1.Items(6).SubItems(1).Text = ConvSize(UserInfo.trash_size)
         SummaryDialog.ListViewEmbeddedControls1.Items(7).SubItems(1).Text = CStr(UserInfo.unlimited_autoupload_enabled)
         SummaryDialog.ListViewEmbeddedControls1.Items(8).SubItems(1).Text = UserInfo.max_file_size
         SummaryDialog.ListViewEmbeddedControls1.Items(9).SubItems(1).Text = UserInfo.system_folders.applications

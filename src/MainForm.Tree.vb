@@ -100,14 +100,14 @@ Partial Public Class MainForm
     Public ReadOnly Property ExpClnt As EClient
         Get
             Dim prog As New Progress(Of ReportStatus)(AddressOf ReportPercentChanged)
-            Dim _proxy = New ProxyConfig() With {.ProxyIP = ReadOnlySettings.Opt.ProxyIP, .ProxyPort = ReadOnlySettings.Opt.ProxyPort, .ProxyUsername = ReadOnlySettings.Opt.ProxyUsername, .ProxyPassword = ReadOnlySettings.Opt.ProxyPassword, .SetProxy = ReadOnlySettings.Opt.SetProxy}
-            Return New EClient(_proxy, TimeSpan.FromMinutes(ReadOnlySettings.Opt.DownloadingUploadingTimeout), False, prog)
+            Dim _proxy = New ProxyConfig() With {.ProxyIP = ReadOnlySettings.opt.ProxyIP, .ProxyPort = ReadOnlySettings.opt.ProxyPort, .ProxyUsername = ReadOnlySettings.opt.ProxyUsername, .ProxyPassword = ReadOnlySettings.opt.ProxyPassword, .SetProxy = ReadOnlySettings.opt.SetProxy}
+            Return New EClient(_proxy, TimeSpan.FromMinutes(ReadOnlySettings.opt.DownloadingUploadingTimeout), False, prog)
         End Get
     End Property
 #End Region
 
     Private Sub CB_ShowPreview_Click(sender As Object, e As EventArgs) Handles CB_ShowPreview.Click
-        ReadOnlySettings.Opt.ShowImageThumbnail = CB_ShowPreview.Checked
+        ReadOnlySettings.opt.ShowImageThumbnail = CB_ShowPreview.Checked
     End Sub
 
     Private Sub ExcelToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ExcelToolStripMenuItem1.Click

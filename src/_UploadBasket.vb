@@ -21,7 +21,7 @@ Partial Public Class _UploadBasket
 
     Public Sub AddFiles(Files As IEnumerable(Of String))
         For Each LocalFile In Files.Where(AddressOf IO.File.Exists)
-            ListView1.Items.Add(New ListViewItem({IO.Path.GetFileName(LocalFile), FuncCore.ConvSize(New IO.FileInfo(LocalFile).Length), "Waiting"}) With {.Tag = LocalFile})
+            ListView1.Items.Add(New ListViewItem({IO.Path.GetFileName(LocalFile), MainForm.ConvSize(New IO.FileInfo(LocalFile).Length), "Waiting"}) With {.Tag = LocalFile})
         Next
     End Sub
 
