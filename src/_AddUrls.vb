@@ -73,7 +73,7 @@ Partial Public Class _AddUrls
         Dim BitlyApiKey As String = "YOUR_BITLY_ACCESS_TOKEN"
 
         ' SHORTENER_URL names the shortening service's address; the default is the public one.
-        Dim URL2 = $"{If(Environment.GetEnvironmentVariable("SHORTENER_URL"), "https://api-ssl.bitly.com")}/v3/shorten?access_token={BitlyApiKey}&longUrl={Link}&format=txt"
+        Dim URL = $"{If(Environment.GetEnvironmentVariable("SHORTENER_URL"), "https://api-ssl.bitly.com")}/v3/shorten?access_token={BitlyApiKey}&longUrl={Link}&format=txt"
         Dim LinkR As String
         Dim PostValues As String = ""
         Dim encoding As UTF8Encoding = New UTF8Encoding()
@@ -81,7 +81,7 @@ Partial Public Class _AddUrls
 
         LINKCOLLECT.Clear()
 
-        Dim req = CType(HttpWebRequest.Create(URL2), HttpWebRequest)
+        Dim req = CType(HttpWebRequest.Create(URL), HttpWebRequest)
 
         req.Method = "POST"
         req.ContentType = "application/x-www-form-urlencoded"
