@@ -79,8 +79,6 @@ Partial Public Class _AddUrls
         Dim encoding As UTF8Encoding = New UTF8Encoding()
         Dim byte1 As Byte() = encoding.GetBytes(PostValues)
 
-        LINKCOLLECT.Clear()
-
         Dim req = CType(HttpWebRequest.Create(URL), HttpWebRequest)
 
         req.Method = "POST"
@@ -102,9 +100,6 @@ Partial Public Class _AddUrls
 
         Return Await Task(Of String).Run(Function() LinkR)
     End Function
-
-    ''' <summary>The links sent for shortening, collected anew for each request.</summary>
-    Private Shared ReadOnly LINKCOLLECT As New List(Of String)
 
     ''' <summary>The file name of a "url*name" line; empty when the line names none.</summary>
     Private Shared Function LineFilename(Line As String) As String
